@@ -32,12 +32,12 @@ Class ucInjury
 
         Select Case e.KeyCode
 
-            Case SBOptions.Item("BloodHome") : hBloodH.Running = Not hBloodH.Running
-            Case SBOptions.Item("BloodVisitor") : hBloodV.Running = Not hBloodV.Running
-            Case SBOptions.Item("InjuryHome") : hInjuryH.Running = Not hInjuryH.Running
-            Case SBOptions.Item("InjuryVisitor") : hInjuryV.Running = Not hInjuryV.Running
-            Case SBOptions.Item("RecoveryHome") : hRecoveryH.Running = Not hRecoveryH.Running
-            Case SBOptions.Item("RecoveryVisitor") : hRecoveryV.Running = Not hRecoveryV.Running
+            Case SBOptions.Key("BloodHome") : hBloodH.Running = Not hBloodH.Running
+            Case SBOptions.Key("BloodVisitor") : hBloodV.Running = Not hBloodV.Running
+            Case SBOptions.Key("InjuryHome") : hInjuryH.Running = Not hInjuryH.Running
+            Case SBOptions.Key("InjuryVisitor") : hInjuryV.Running = Not hInjuryV.Running
+            Case SBOptions.Key("RecoveryHome") : hRecoveryH.Running = Not hRecoveryH.Running
+            Case SBOptions.Key("RecoveryVisitor") : hRecoveryV.Running = Not hRecoveryV.Running
 
         End Select
 
