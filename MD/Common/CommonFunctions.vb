@@ -1,0 +1,51 @@
+Imports Microsoft.VisualBasic.PowerPacks
+
+Namespace Common
+
+    Public Module CommonFunctions
+
+        ''' <summary>
+        ''' Sets the named property on every control of the type inside the container, at any depth.
+        ''' </summary>
+        Public Sub SetProperty(ByVal container As Control, ByVal type As Type, ByVal propertyName As String, ByVal value As Object)
+            For Each Child As Control In container.Controls
+                If type.IsInstanceOfType(Child) Then CallByName(Child, propertyName, CallType.Set, value)
+                SetProperty(Child, type, propertyName, value)
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' Sets DigitType on every LED inside the container, at any depth.
+        ''' </summary>
+        Public Sub SetDigitType(ByVal container As Control, ByVal digitType As LED.LEDTypeEnum)
+            SetProperty(container, GetType(LED.LEDBase), "DigitType", digitType)
+        End Sub
+
+        ''' <summary>
+        ''' Scales the locations and sizes of the shapes, which are not controls, as the control
+        ''' scaling does for controls.
+        ''' </summary>
+        Public Sub ScaleShapes(ByVal shapeContainer As ShapeContainer, ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            For Each S As Shape In shapeContainer.Shapes
+                Dim L As Point = S.Location
+                Dim Z As Size = S.Size
+                If (specified And BoundsSpecified.X) <> 0 Then L.X = CInt(L.X * factor.Width)
+                If (specified And BoundsSpecified.Y) <> 0 Then L.Y = CInt(L.Y * factor.Height)
+                If (specified And BoundsSpecified.Width) <> 0 Then Z.Width = CInt(Z.Width * factor.Width)
+                If (specified And BoundsSpecified.Height) <> 0 Then Z.Height = CInt(Z.Height * factor.Height)
+                S.Location = L
+                S.Size = Z
+            Next
+        End Sub
+
+        ''' <summary>
+        ''' The time of day as the period LED shows it: hours (0 to 23, no leading zero) and minutes.
+        ''' </summary>
+        Public Function GetCurrentTimeForLed() As String
+            Dim Time As Date = Now
+            Return Time.Hour & ":" & Time.Minute.ToString("00")
+        End Function
+
+    End Module
+
+End Namespace

@@ -1,0 +1,49 @@
+Namespace Common
+
+    ''' <summary>
+    ''' Plays a wave file once or in a loop. An empty location or a missing file plays nothing.
+    ''' </summary>
+    Public Class PlaySound
+
+        Private m_Player As New System.Media.SoundPlayer
+        Private m_Looping As Boolean
+
+        Public Property SoundLocation() As String
+
+        Public ReadOnly Property IsLooping() As Boolean
+            Get
+                Return m_Looping
+            End Get
+        End Property
+
+        ''' <summary>
+        ''' Plays the file once without waiting for it to end.
+        ''' </summary>
+        Public Sub PlayOnce()
+            m_Looping = False
+            If Ready() Then m_Player.Play()
+        End Sub
+
+        Public Sub PlayLooping()
+            If Not Ready() Then Exit Sub
+            m_Player.PlayLooping()
+            m_Looping = True
+        End Sub
+
+        Public Sub StopPlaying()
+            m_Player.Stop()
+            m_Looping = False
+        End Sub
+
+        ''' <summary>
+        ''' True when SoundLocation names a file that exists; hands it to the player.
+        ''' </summary>
+        Private Function Ready() As Boolean
+            If String.IsNullOrEmpty(SoundLocation) OrElse Not IO.File.Exists(SoundLocation) Then Return False
+            If m_Player.SoundLocation <> SoundLocation Then m_Player.SoundLocation = SoundLocation
+            Return True
+        End Function
+
+    End Class
+
+End Namespace
