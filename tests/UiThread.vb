@@ -55,6 +55,9 @@ Friend Module UiThread
         If Not m_Started Then
             m_Started = True
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Wrestling Collegiate Scoreboard", False)
+            ' The program finds its help file beside the program; here the program is the test host.
+            Board.ScoreboardControl.Help = New MD.Common.HelpFile(Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmSplash.Icon, "Wrestling Collegiate Scoreboard",
+                IO.Path.Combine(Wrestling_Scoreboard_Pro.My.MyProject.Application.Info.DirectoryPath, "Wrestling Collegiate Scoreboard.rtf"))
             Board.Show()
             ' The splash closes itself after a few seconds; the help window follows it.
             Pump(4000)
