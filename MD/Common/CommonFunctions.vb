@@ -22,19 +22,14 @@ Namespace Common
         End Sub
 
         ''' <summary>
-        ''' Scales the locations and sizes of the shapes, which are not controls, as the control
-        ''' scaling does for controls.
+        ''' Scales the locations and sizes of the shapes, which are not controls, whole, as the
+        ''' control scaling does for child controls, whichever of the container's own bounds are
+        ''' specified.
         ''' </summary>
         Public Sub ScaleShapes(ByVal shapeContainer As ShapeContainer, ByVal factor As SizeF, ByVal specified As BoundsSpecified)
             For Each S As Shape In shapeContainer.Shapes
-                Dim L As Point = S.Location
-                Dim Z As Size = S.Size
-                If (specified And BoundsSpecified.X) <> 0 Then L.X = CInt(L.X * factor.Width)
-                If (specified And BoundsSpecified.Y) <> 0 Then L.Y = CInt(L.Y * factor.Height)
-                If (specified And BoundsSpecified.Width) <> 0 Then Z.Width = CInt(Z.Width * factor.Width)
-                If (specified And BoundsSpecified.Height) <> 0 Then Z.Height = CInt(Z.Height * factor.Height)
-                S.Location = L
-                S.Size = Z
+                S.Location = New Point(CInt(S.Location.X * factor.Width), CInt(S.Location.Y * factor.Height))
+                S.Size = New Size(CInt(S.Size.Width * factor.Width), CInt(S.Size.Height * factor.Height))
             Next
         End Sub
 

@@ -37,6 +37,9 @@ Namespace Common
         ''' </summary>
         Public Sub RecordProps()
             m_Size = m_Container.ClientSize
+            ' A container docked to fill its parent may not be laid out yet (a form's Load comes
+            ' first): its size is then the parent's.
+            If m_Container.Dock = DockStyle.Fill AndAlso m_Container.Parent IsNot Nothing Then m_Size = m_Container.Parent.ClientSize
             m_Controls.Clear()
             m_Shapes.Clear()
             For Each Child As Control In m_Container.Controls
