@@ -179,6 +179,7 @@ Friend Class ucScoreboard
     Friend Sub PeriodClockReset()
         ' Ignored outside Period mode, so callers that reset must restore Period mode first.
         If Not CanResetPeriodClock() Then Exit Sub
+        hPeriodTime.CountUpToTime = GetCurrentPeriodLength()
         Select Case SBOptions.ClockDirection("PeriodDirection")
             Case TimeKeeper.CountDirectionEnum.Down
                 ' Counting down starts from the length set for the current period. Counting up
@@ -626,8 +627,6 @@ Friend Class ucScoreboard
         'Sync the frmController screen
         SetDigitType(frmController.InjuryController, SBOptions.DigitType("DigitType"))
 
-        ' In this file CountUpToTime is set only here. A later change of period does not update
-        ' it, while the end-of-period check reads GetCurrentPeriodLength directly.
         hTimeOutTime.CountUpToTime = SBOptions.Time("TimeOutLength")
         hPeriodTime.CountDirection = SBOptions.ClockDirection("PeriodDirection")
         hPeriodTime.CountUpToTime = GetCurrentPeriodLength()

@@ -1,19 +1,9 @@
 Public Class StartTests
 
     <Fact>
-    Public Sub ScoreboardStartsWithTheMatchReset()
-        UiThread.Run(Sub()
-                         Dim Board = UiThread.Scoreboard()
-                         Assert.False(Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmSplash.Visible)
-                         With Board.ScoreboardControl
-                             Assert.Equal("1", .lednPeriod.Text)
-                             Assert.Equal("2:00", .ledtPeriodTime.Text)
-                             Assert.Equal("0", .lednPlayerScoreHome.Text)
-                             Assert.Equal("0", .lednPlayerScoreVisitor.Text)
-                             Assert.Equal("Home Contender", .lblPlayerNameHome.Text)
-                             Assert.Equal("Visitor Team", .lblTeamNameVisitor.Text)
-                         End With
-                     End Sub)
+    Public Sub ScoreboardStartsWithTheMatchResetTheSplashAndTheHelp()
+        UiThread.Run(Sub() UiThread.Scoreboard())
+        Assert.Equal({"False", "1", "2:00", "0", "0", "Home Contender", "Visitor Team", "1"}, UiThread.StartState)
     End Sub
 
 End Class
