@@ -310,12 +310,9 @@ Public Class JobsTests
     Public Sub HelpShowsTheHelpFile()
         UiThread.Run(Sub()
                          Dim Board = UiThread.Fresh()
-                         For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
-                             If TypeOf Open.Controls(0) Is RichTextBox Then Open.Close()
-                         Next
+                         CloseHelp()
                          UiThread.Press(Board.ScoreboardControl, Keys.F1)
-                         UiThread.Pump(200)
-                         Dim Help = Application.OpenForms.Cast(Of Form).Single(Function(f) f.Visible AndAlso TypeOf f.Controls(0) Is RichTextBox)
+                         Dim Help = HelpWindow()
                          Assert.Contains("Start or stop the period clock", Help.Controls(0).Text)
                          Assert.Same(Board, Help.Owner)
                      End Sub)
@@ -331,6 +328,10 @@ Public Class JobsTests
                          Assert.Equal(Screen.FromControl(Board).Bounds, Board.Bounds)
                          UiThread.Press(Board.ScoreboardControl, Keys.F11)
                          Assert.Equal(Before, Board.Bounds)
+                         UiThread.Press(Controller.ScoreboardController, Keys.F11)
+                         Assert.Equal(FormBorderStyle.None, Controller.FormBorderStyle)
+                         UiThread.Press(Controller.ScoreboardController, Keys.F11)
+                         Assert.Equal(FormBorderStyle.Sizable, Controller.FormBorderStyle)
 
                          Board.Bounds = New Rectangle(40, 30, 700, 420)
                          UiThread.CallProtected(Board, "OnFormClosed", New FormClosedEventArgs(CloseReason.UserClosing))
@@ -366,11 +367,119 @@ Public Class JobsTests
                          For Each Child As Control In Panel.Controls
                              Assert.True(Panel.ClientRectangle.Contains(Child.Bounds), Child.Name)
                          Next
-                         Assert.True(Panel.shpInner.Location.X < Panel.ledtPeriodTime.Left)
+                         Assert.True(New Rectangle(Panel.shpInner.Location, Panel.shpInner.Size).Contains(Panel.ledtPeriodTime.Bounds))
                          Assert.True(TextRenderer.MeasureText(Panel.lblTeamNameHome.Text, Panel.lblTeamNameHome.Font).Width <= Panel.lblTeamNameHome.Width)
                          Board.ClientSize = New Size(1000, 560)
                          UiThread.Pump(100)
                          Assert.True(Panel.ledtPeriodTime.FontSize > 100)
+                         Controller.ClientSize = New Size(500, 300)
+                         UiThread.Pump(100)
+                         For Each Child As Control In Controller.ScoreboardController.Controls
+                             Assert.True(Controller.ScoreboardController.ClientRectangle.Contains(Child.Bounds), Child.Name)
+                         Next
+                     End Sub)
+    End Sub
+
+    Private Shared Function AllControls(ByVal root As Control) As IEnumerable(Of Control)
+        Return root.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
+    End Function
+
+    Private Shared Sub CloseHelp()
+        For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Open.Controls.Count > 0 AndAlso TypeOf Open.Controls(0) Is RichTextBox Then Open.Close()
+        Next
+    End Sub
+
+    Private Shared Function HelpWindow() As Form
+        UiThread.Pump(200)
+        Return Application.OpenForms.Cast(Of Form).Single(Function(f) f.Visible AndAlso f.Controls.Count > 0 AndAlso TypeOf f.Controls(0) Is RichTextBox)
+    End Function
+
+    Private Shared Function Options() As frmOptions
+        Return Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmOptions
+    End Function
+
+    <Fact>
+    Public Sub OptionsTakenWithOkAreSavedAndTakeEffectAndCancelChangesNothing()
+        UiThread.Run(Sub()
+                         Dim Board = UiThread.Fresh()
+                         Dim Panel = Board.ScoreboardControl
+                         UiThread.InDialog(AddressOf Options, Sub()
+                                                                 Options.tsTeamNameHome.Text = "Lions"
+                                                                 Options.btnCancel.PerformClick()
+                                                             End Sub, Sub() UiThread.Press(Panel, Keys.F2))
+                         Assert.Equal("Home Team", Panel.lblTeamNameHome.Text)
+
+                         UiThread.InDialog(AddressOf Options, Sub()
+                                                                 Dim Dialog = Options()
+                                                                 Assert.Equal("Home Team", Dialog.tsTeamNameHome.Text)
+                                                                 Assert.Equal(Keys.Q, Dialog.ksHomePlus1.KeyCode)
+                                                                 Dialog.tsTeamNameHome.Text = "Lions"
+                                                                 UiThread.CallProtected(Dialog.ksHomePlus1.Controls.OfType(Of TextBox).Single(), "OnKeyDown", New KeyEventArgs(Keys.J))
+                                                                 UiThread.CallProtected(Dialog.ksVisitorPlus1.Controls.OfType(Of TextBox).Single(), "OnKeyDown", New KeyEventArgs(Keys.F1))
+                                                                 Assert.Equal(Keys.W, Dialog.ksVisitorPlus1.KeyCode)
+                                                                 UiThread.CallProtected(Dialog.chkShowControlScreen, "OnClick", EventArgs.Empty)
+                                                                 Assert.Equal(CheckState.Unchecked, Dialog.chkShowControlScreen.CheckState)
+                                                                 Dialog.udSelectedThickness.Value = 3
+                                                                 Dialog.btnOk.PerformClick()
+                                                             End Sub, Sub() UiThread.Press(Panel, Keys.F2))
+                         Assert.Equal("Lions", Panel.lblTeamNameHome.Text)
+                         Assert.Equal("Lions", Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmController.ScoreboardController.lblTeamNameHome.Text)
+                         Assert.Equal(3L, Panel.MyHighlight.Thickness)
+                         Assert.False(Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmController.Visible)
+                         UiThread.Press(Panel, Keys.J)
+                         UiThread.Press(Panel, Keys.W)
+                         Assert.Equal({"1", "1"}, {Panel.lednPlayerScoreHome.Text, Panel.lednPlayerScoreVisitor.Text})
+
+                         Dim Restarted As New MD.Options.OptionStore
+                         Restarted.TextAdd("TeamNameHome", "")
+                         Restarted.KeyAdd("HomeScorePlus1", Keys.Q)
+                         Restarted.LoadFromRegistry("Wrestling Collegiate Scoreboard")
+                         Assert.Equal("Lions", Restarted.Text("TeamNameHome"))
+                         Assert.Equal(Keys.J, Restarted.Key("HomeScorePlus1"))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub DigitTypeChosenInTheOptionsRedrawsEveryDisplay()
+        UiThread.Run(Sub()
+                         Dim Board = UiThread.Fresh()
+                         UiThread.InDialog(AddressOf Options, Sub()
+                                                                 Dim Sample = AllControls(Options.dsDigitType).OfType(Of MD.LED.LEDNumber).Single(Function(d) d.Parent.Tag.Equals(MD.LED.LEDTypeEnum.FontDigit))
+                                                                 UiThread.CallProtected(Sample, "OnClick", EventArgs.Empty)
+                                                                 Options.btnOk.PerformClick()
+                                                             End Sub, Sub() UiThread.Press(Board.ScoreboardControl, Keys.F2))
+                         Dim Displays = AllControls(Board).Concat(AllControls(Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmController)).OfType(Of MD.LED.LEDBase).ToList()
+                         Assert.Equal(30, Displays.Count)
+                         Assert.All(Displays, Sub(d) Assert.Equal(MD.LED.LEDTypeEnum.FontDigit, d.DigitType))
+                     End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ControlScreenMirrorsTheScoreboardAndItsButtonsAndKeysDriveIt()
+        UiThread.Run(Sub()
+                         Dim Panel = UiThread.Fresh().ScoreboardControl
+                         Dim Screen = Controller.ScoreboardController
+                         UiThread.Press(Screen.btnScoreHomePlus1, Keys.Q)
+                         Assert.Equal("1", Screen.lednPlayerScoreHome.Text)
+                         Assert.Equal(Panel.ledtPeriodTime.ForeColor, Screen.ledtPeriodTime.ForeColor)
+                         Assert.Equal(Panel.BackColor, Screen.BackColor)
+                         Screen.btnPeriodPlus1.PerformClick()
+                         Screen.btnPeriodClockStartStop.PerformClick()
+                         Assert.True(Panel.hPeriodTime.Running)
+                         Screen.btnTimeOut.PerformClick()
+                         Assert.True(Screen.lblTimeout.Visible)
+                         Assert.False(Screen.btnPeriodClockStartStop.Enabled)
+                         Screen.btnTimeOut.PerformClick()
+                         Screen.btnGameClock.PerformClick()
+                         Assert.Equal(Panel.ShowModeEnum.CurrentTime, Panel.ShowMode)
+                         Screen.btnGameClock.PerformClick()
+                         Screen.btnPeriodClockReset.PerformClick()
+                         UiThread.Pump(100)
+                         Assert.Equal({"2", "2:00"}, {Screen.lednPeriod.Text, Screen.ledtPeriodTime.Text})
+                         CloseHelp()
+                         Screen.btnHelp.PerformClick()
+                         Assert.Same(Screen.ParentForm, HelpWindow().Owner)
                      End Sub)
     End Sub
 
