@@ -35,17 +35,19 @@ Public Class LedHandlerTests
 
     <Fact>
     Public Sub KeeperThroughZeroBothWays()
-        Dim tk As New TimeKeeper
-        tk.Direction = TimeKeeper.CountDirectionEnum.Down
-        tk.ClockTime = TimeSpan.FromMilliseconds(100)
-        tk.Running = True
-        Threading.Thread.Sleep(250)
-        Assert.True(tk.ClockTime < TimeSpan.Zero)
-        ' Turning keeps the time counted so far, then it climbs back through zero.
-        tk.Direction = TimeKeeper.CountDirectionEnum.Up
-        Assert.True(tk.ClockTime < TimeSpan.Zero)
-        Threading.Thread.Sleep(400)
-        Assert.True(tk.ClockTime > TimeSpan.Zero)
+        UiThread.Run(Sub()
+            Dim tk As New TimeKeeper
+            tk.Direction = TimeKeeper.CountDirectionEnum.Down
+            tk.ClockTime = TimeSpan.FromMilliseconds(100)
+            tk.Running = True
+            Threading.Thread.Sleep(250)
+            Assert.True(tk.ClockTime < TimeSpan.Zero)
+            ' Turning keeps the time counted so far, then it climbs back through zero.
+            tk.Direction = TimeKeeper.CountDirectionEnum.Up
+            Assert.True(tk.ClockTime < TimeSpan.Zero)
+            Threading.Thread.Sleep(400)
+            Assert.True(tk.ClockTime > TimeSpan.Zero)
+        End Sub)
     End Sub
 
     Private Shared Sub RunToEnd(ByVal h As TimeHandler, ByVal Ticks As List(Of TimeSpan), ByVal Runs As List(Of Boolean))
@@ -63,89 +65,97 @@ Public Class LedHandlerTests
 
     <Fact>
     Public Sub ClockStopsAtItsEnd()
-        Dim Ticks As New List(Of TimeSpan), Runs As New List(Of Boolean)
-        Dim Down As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
-        Down.Time = TimeSpan.FromMilliseconds(300)
-        RunToEnd(Down, Ticks, Runs)
-        Assert.True(Ticks.Count > 1)
-        Assert.Equal(TimeSpan.Zero, Ticks(Ticks.Count - 1))
-        Assert.True(Ticks(Ticks.Count - 2) > TimeSpan.Zero)
+        UiThread.Run(Sub()
+            Dim Ticks As New List(Of TimeSpan), Runs As New List(Of Boolean)
+            Dim Down As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
+            Down.Time = TimeSpan.FromMilliseconds(300)
+            RunToEnd(Down, Ticks, Runs)
+            Assert.True(Ticks.Count > 1)
+            Assert.Equal(TimeSpan.Zero, Ticks(Ticks.Count - 1))
+            Assert.True(Ticks(Ticks.Count - 2) > TimeSpan.Zero)
 
-        Ticks.Clear() : Runs.Clear()
-        Dim Up As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
-        Up.CountDirection = TimeKeeper.CountDirectionEnum.Up
-        Up.CountUpToTime = TimeSpan.FromMilliseconds(300)
-        RunToEnd(Up, Ticks, Runs)
-        Assert.True(Ticks(Ticks.Count - 1) >= Up.CountUpToTime)
-        Assert.True(Ticks(Ticks.Count - 2) < Up.CountUpToTime)
+            Ticks.Clear() : Runs.Clear()
+            Dim Up As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
+            Up.CountDirection = TimeKeeper.CountDirectionEnum.Up
+            Up.CountUpToTime = TimeSpan.FromMilliseconds(300)
+            RunToEnd(Up, Ticks, Runs)
+            Assert.True(Ticks(Ticks.Count - 1) >= Up.CountUpToTime)
+            Assert.True(Ticks(Ticks.Count - 2) < Up.CountUpToTime)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub MinutesAndTenthsTexts()
-        Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
-        Dim LED As New LEDTime
-        h.AddLEDTime(LED)
-        h.Time = New TimeSpan(0, 2, 0) : Assert.Equal("2:00", LED.Text)
-        h.Time = New TimeSpan(0, 10, 5) : Assert.Equal("10:05", LED.Text)
-        h.Time = New TimeSpan(0, 0, 59) : Assert.Equal("0:59", LED.Text)
-        h.DecimalsUnderMinute = 1
-        h.Time = New TimeSpan(0, 0, 0, 59, 900) : Assert.Equal("59.9", LED.Text)
-        h.Time = New TimeSpan(0, 0, 0, 9, 500) : Assert.Equal("9.5", LED.Text)
-        ' Never a time not reached yet: down rounds up (0.0 only at zero), up rounds down.
-        h.Time = TimeSpan.FromMilliseconds(59950) : Assert.Equal("1:00", LED.Text)
-        h.Time = TimeSpan.FromMilliseconds(50) : Assert.Equal("0.1", LED.Text)
-        h.CountDirection = TimeKeeper.CountDirectionEnum.Up
-        h.UpdateDisplay() : Assert.Equal("0.0", LED.Text)
-        h.Time = TimeSpan.FromMilliseconds(59950) : Assert.Equal("59.9", LED.Text)
-        ' Disabled, it leaves the LED alone.
-        h.Enabled = False
-        h.Time = New TimeSpan(0, 3, 0) : Assert.Equal("59.9", LED.Text)
+        UiThread.Run(Sub()
+            Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
+            Dim LED As New LEDTime
+            h.AddLEDTime(LED)
+            h.Time = New TimeSpan(0, 2, 0) : Assert.Equal("2:00", LED.Text)
+            h.Time = New TimeSpan(0, 10, 5) : Assert.Equal("10:05", LED.Text)
+            h.Time = New TimeSpan(0, 0, 59) : Assert.Equal("0:59", LED.Text)
+            h.DecimalsUnderMinute = 1
+            h.Time = New TimeSpan(0, 0, 0, 59, 900) : Assert.Equal("59.9", LED.Text)
+            h.Time = New TimeSpan(0, 0, 0, 9, 500) : Assert.Equal("9.5", LED.Text)
+            ' Never a time not reached yet: down rounds up (0.0 only at zero), up rounds down.
+            h.Time = TimeSpan.FromMilliseconds(59950) : Assert.Equal("1:00", LED.Text)
+            h.Time = TimeSpan.FromMilliseconds(50) : Assert.Equal("0.1", LED.Text)
+            h.CountDirection = TimeKeeper.CountDirectionEnum.Up
+            h.UpdateDisplay() : Assert.Equal("0.0", LED.Text)
+            h.Time = TimeSpan.FromMilliseconds(59950) : Assert.Equal("59.9", LED.Text)
+            ' Disabled, it leaves the LED alone.
+            h.Enabled = False
+            h.Time = New TimeSpan(0, 3, 0) : Assert.Equal("59.9", LED.Text)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub ValueAndTimeKeptInRange()
-        Dim Period As New NumberHandler(1, 9)
-        Period.Value = CStr(CDbl(Period.Value) - 1) : Assert.Equal("1", Period.Value)
-        Period.Value = Period.Value + 20 : Assert.Equal("9", Period.Value)
-        Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
-        h.Time = New TimeSpan(0, 200, 0) : Assert.Equal(New TimeSpan(0, 99, 59), h.Time)
-        h.Time = TimeSpan.FromSeconds(-5) : Assert.Equal(TimeSpan.Zero, h.Time)
+        UiThread.Run(Sub()
+            Dim Period As New NumberHandler(1, 9)
+            Period.Value = CStr(CDbl(Period.Value) - 1) : Assert.Equal("1", Period.Value)
+            Period.Value = Period.Value + 20 : Assert.Equal("9", Period.Value)
+            Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
+            h.Time = New TimeSpan(0, 200, 0) : Assert.Equal(New TimeSpan(0, 99, 59), h.Time)
+            h.Time = TimeSpan.FromSeconds(-5) : Assert.Equal(TimeSpan.Zero, h.Time)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub UserEntryOnFocusedLED()
-        Dim Period As New NumberHandler(1, 9)
-        Dim LEDN As New KeyLEDNumber With {.MaxValue = 9}
-        Period.AddLEDNumber(LEDN)
-        Dim Values As New List(Of String)
-        AddHandler Period.ValueChanged, Sub(v, r) If r = NumberHandler.ValueChangedReason.UserEntry Then Values.Add(v)
-        Using F As Form = Shown(LEDN)
-            LEDN.Press(Keys.D0, Keys.Enter)
-        End Using
-        Assert.Equal(New String() {"1"}, Values.ToArray())
+        UiThread.Run(Sub()
+            Dim Period As New NumberHandler(1, 9)
+            Dim LEDN As New KeyLEDNumber With {.MaxValue = 9}
+            Period.AddLEDNumber(LEDN)
+            Dim Values As New List(Of String)
+            AddHandler Period.ValueChanged, Sub(v, r) If r = NumberHandler.ValueChangedReason.UserEntry Then Values.Add(v)
+            Using F As Form = Shown(LEDN)
+                LEDN.Press(Keys.D0, Keys.Enter)
+            End Using
+            Assert.Equal(New String() {"1"}, Values.ToArray())
 
-        Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
-        Dim LED As New KeyLEDTime
-        h.AddLEDTime(LED)
-        Dim Times As New List(Of TimeSpan)
-        AddHandler h.TimeChanged, Sub(t, r) If r = TimeHandler.TimeChangedReason.UserEntry Then Times.Add(t)
-        Using F As Form = Shown(LED)
-            LED.Press(Keys.D1, Keys.NumPad3, Keys.D0)
-            Assert.Equal("1:30", LED.Text)
-            LED.Press(Keys.Enter)
+            Dim h As New TimeHandler(New TimeSpan(0, 99, 59), False, 2)
+            Dim LED As New KeyLEDTime
+            h.AddLEDTime(LED)
+            Dim Times As New List(Of TimeSpan)
+            AddHandler h.TimeChanged, Sub(t, r) If r = TimeHandler.TimeChangedReason.UserEntry Then Times.Add(t)
+            Using F As Form = Shown(LED)
+                LED.Press(Keys.D1, Keys.NumPad3, Keys.D0)
+                Assert.Equal("1:30", LED.Text)
+                LED.Press(Keys.Enter)
+                Assert.Equal(New TimeSpan(0, 1, 30), h.Time)
+                LED.Press(Keys.D5)
+                Assert.Equal("0:05", LED.Text)
+                LED.Press(Keys.Escape)
+                Assert.Equal("1:30", LED.Text)
+                h.AllowUserEntry = False
+                LED.Press(Keys.D5, Keys.Enter)
+                h.AllowUserEntry = True
+                h.Enabled = False
+                LED.Press(Keys.D5, Keys.Enter)
+            End Using
             Assert.Equal(New TimeSpan(0, 1, 30), h.Time)
-            LED.Press(Keys.D5)
-            Assert.Equal("0:05", LED.Text)
-            LED.Press(Keys.Escape)
-            Assert.Equal("1:30", LED.Text)
-            h.AllowUserEntry = False
-            LED.Press(Keys.D5, Keys.Enter)
-            h.AllowUserEntry = True
-            h.Enabled = False
-            LED.Press(Keys.D5, Keys.Enter)
-        End Using
-        Assert.Equal(New TimeSpan(0, 1, 30), h.Time)
-        Assert.Equal(New TimeSpan() {New TimeSpan(0, 1, 30)}, Times.ToArray())
+            Assert.Equal(New TimeSpan() {New TimeSpan(0, 1, 30)}, Times.ToArray())
+        End Sub)
     End Sub
 
 End Class

@@ -57,6 +57,7 @@ Namespace Common
                 Key.SetValue("Width", Bounds.Width)
                 Key.SetValue("Height", Bounds.Height)
                 Key.SetValue("State", State.ToString)
+                Key.Flush()
             End Using
         End Sub
 

@@ -223,6 +223,9 @@ Namespace Options
                 For Each name As String In m_ClockDirections.Names
                     regKey.SetValue("ClockDirection_" & name, CInt(ClockDirection(name)))
                 Next
+                ' Written now: Mono otherwise writes a closed key a few seconds later, after a
+                ' new reader (or the end of the program) may have missed it.
+                regKey.Flush()
             End Using
         End Sub
 
