@@ -213,7 +213,7 @@ Public Class JobsTests
                          UiThread.Press(Panel, Keys.Pause)
                          UiThread.Press(Panel, Keys.Pause)
                          Assert.False(Panel.lblTimeout.Visible)
-                         Assert.Equal(Panel.ShowModeEnum.Period, Panel.ShowMode)
+                         Assert.Equal(ucScoreboard.ShowModeEnum.Period, Panel.ShowMode)
                      End Sub)
     End Sub
 
@@ -228,7 +228,7 @@ Public Class JobsTests
                          Assert.Equal("2:00", Panel.ledtPeriodTime.Text)
                          UiThread.Press(Panel, Keys.S)
                          UiThread.Press(Panel, Keys.C)
-                         Assert.Equal(Panel.ShowModeEnum.Period, Panel.ShowMode)
+                         Assert.Equal(ucScoreboard.ShowModeEnum.Period, Panel.ShowMode)
                      End Sub)
     End Sub
 
@@ -240,6 +240,12 @@ Public Class JobsTests
                          Assert.True(Board.psBuzzer.IsLooping)
                          UiThread.CallProtected(Board, "OnKeyUp", New KeyEventArgs(Keys.B))
                          Assert.False(Board.psBuzzer.IsLooping)
+                         ' Pressed again and again before the sound has ended, it plays on.
+                         For Press As Integer = 1 To 100
+                             UiThread.CallProtected(Board, "OnKeyDown", New KeyEventArgs(Keys.B))
+                             Threading.Thread.Sleep(Press Mod 5)
+                             UiThread.CallProtected(Board, "OnKeyUp", New KeyEventArgs(Keys.B))
+                         Next
                          Dim Button = Controller.ScoreboardController.btnBuzzer
                          UiThread.CallProtected(Button, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                          Assert.True(Board.psBuzzer.IsLooping)
@@ -472,7 +478,7 @@ Public Class JobsTests
                          Assert.False(Screen.btnPeriodClockStartStop.Enabled)
                          Screen.btnTimeOut.PerformClick()
                          Screen.btnGameClock.PerformClick()
-                         Assert.Equal(Panel.ShowModeEnum.CurrentTime, Panel.ShowMode)
+                         Assert.Equal(ucScoreboard.ShowModeEnum.CurrentTime, Panel.ShowMode)
                          Screen.btnGameClock.PerformClick()
                          Screen.btnPeriodClockReset.PerformClick()
                          UiThread.Pump(100)

@@ -17,17 +17,27 @@ Friend Module UiThread
     Friend Sub Run(ByVal action As Action)
         If m_Host Is Nothing Then
             Dim Ready As New ManualResetEvent(False)
+            Dim StartFailure As Exception = Nothing
             Dim T As New Thread(Sub()
-                                    m_Host = New Control
-                                    m_Host.CreateControl()
-                                    Dim H As IntPtr = m_Host.Handle
-                                    Ready.Set()
-                                    Application.Run()
+                                    Try
+                                        m_Host = New Control
+                                        m_Host.CreateControl()
+                                        Dim H As IntPtr = m_Host.Handle
+                                    Catch ex As Exception
+                                        StartFailure = ex
+                                    Finally
+                                        Ready.Set()
+                                    End Try
+                                    If StartFailure Is Nothing Then Application.Run()
                                 End Sub)
             T.SetApartmentState(ApartmentState.STA)
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
+            If StartFailure IsNot Nothing Then
+                m_Host = Nothing
+                Throw New InvalidOperationException("The forms' thread did not start", StartFailure)
+            End If
         End If
         Dim Failure As Exception = Nothing
         m_Host.Invoke(Sub()

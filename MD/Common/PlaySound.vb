@@ -36,11 +36,15 @@ Namespace Common
         End Sub
 
         ''' <summary>
-        ''' True when SoundLocation names a file that exists; hands it to the player.
+        ''' True when SoundLocation names a file that exists; stops what plays and gives that
+        ''' file a new player: Mono's player shares one sound device among the threads of all its
+        ''' plays, so a play started before the last one has ended (the buzzer pressed again)
+        ''' could crash the program.
         ''' </summary>
         Private Function Ready() As Boolean
             If String.IsNullOrEmpty(SoundLocation) OrElse Not IO.File.Exists(SoundLocation) Then Return False
-            If m_Player.SoundLocation <> SoundLocation Then m_Player.SoundLocation = SoundLocation
+            m_Player.Stop()
+            m_Player = New System.Media.SoundPlayer(SoundLocation)
             Return True
         End Function
 
