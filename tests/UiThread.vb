@@ -34,6 +34,7 @@ Friend Module UiThread
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Shutdown(T)
             If StartFailure IsNot Nothing Then
                 m_Host = Nothing
                 Throw New InvalidOperationException("The forms' thread did not start", StartFailure)
@@ -48,6 +49,21 @@ Friend Module UiThread
                           End Try
                       End Sub)
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ''' <summary>
+    ''' Closes the forms and ends their thread before the tests' domain unloads: Mono can crash
+    ''' unloading a domain whose forms still run.
+    ''' </summary>
+    Private Sub Shutdown(ByVal formsThread As Thread)
+        If m_Host Is Nothing Then Exit Sub
+        m_Host.Invoke(Sub()
+                          For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
+                              Open.Dispose()
+                          Next
+                          Application.ExitThread()
+                      End Sub)
+        formsThread.Join(5000)
     End Sub
 
     ''' <summary>Lets the message loop run for the given time (timers tick, events arrive).</summary>
