@@ -14,6 +14,8 @@ Friend Module UiThread
     ''' <summary>What the scoreboard showed once it had started: splash shown, period, clock, scores, names, help windows.</summary>
     Friend StartState As String()
 
+    Private ReadOnly ProgramFolder As String = IO.Path.GetDirectoryName(GetType(Wrestling_Scoreboard_Pro.frmScoreboard).Assembly.Location)
+
     Friend Sub Run(ByVal action As Action)
         If m_Host Is Nothing Then
             Dim Ready As New ManualResetEvent(False)
@@ -34,7 +36,6 @@ Friend Module UiThread
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
-            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() Shutdown(T)
             If StartFailure IsNot Nothing Then
                 m_Host = Nothing
                 Throw New InvalidOperationException("The forms' thread did not start", StartFailure)
@@ -49,21 +50,6 @@ Friend Module UiThread
                           End Try
                       End Sub)
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
-    End Sub
-
-    ''' <summary>
-    ''' Closes the forms and ends their thread before the tests' domain unloads: Mono can crash
-    ''' unloading a domain whose forms still run.
-    ''' </summary>
-    Private Sub Shutdown(ByVal formsThread As Thread)
-        If m_Host Is Nothing Then Exit Sub
-        m_Host.Invoke(Sub()
-                          For Each Open As Form In Application.OpenForms.Cast(Of Form).ToList()
-                              Open.Dispose()
-                          Next
-                          Application.ExitThread()
-                      End Sub)
-        formsThread.Join(5000)
     End Sub
 
     ''' <summary>Lets the message loop run for the given time (timers tick, events arrive).</summary>
@@ -84,9 +70,10 @@ Friend Module UiThread
         If Not m_Started Then
             m_Started = True
             Microsoft.Win32.Registry.CurrentUser.DeleteSubKeyTree("Software\Wrestling Collegiate Scoreboard", False)
-            ' The program finds its help file beside the program; here the program is the test host.
+            ' The program finds its help file and sounds beside the program; here the program is
+            ' the test host, so they are pointed at the program's own folder.
             Board.ScoreboardControl.Help = New MD.Common.HelpFile(Wrestling_Scoreboard_Pro.My.MyProject.Forms.frmSplash.Icon, "Wrestling Collegiate Scoreboard",
-                IO.Path.Combine(Wrestling_Scoreboard_Pro.My.MyProject.Application.Info.DirectoryPath, "Wrestling Collegiate Scoreboard.rtf"))
+                IO.Path.Combine(ProgramFolder, "Wrestling Collegiate Scoreboard.rtf"))
             Board.Show()
             ' The splash closes itself after a few seconds; the help window follows it.
             Pump(4000)
@@ -109,6 +96,9 @@ Friend Module UiThread
         Wrestling_Scoreboard_Pro.SBOptions.LoadFromRegistry("Wrestling Collegiate Scoreboard")
         ' As at the start: the licence keeps the control screen off.
         Wrestling_Scoreboard_Pro.SBOptions.Text("ShowControlScreen") = "0"
+        For Each Sound As String In {"Buzzer", "EndOfPeriod", "EndOfTimeOut"}
+            Wrestling_Scoreboard_Pro.SBOptions.Sound(Sound) = IO.Path.Combine(ProgramFolder, IO.Path.GetFileName(Wrestling_Scoreboard_Pro.SBOptions.SoundDefault(Sound).Replace("\", "/")))
+        Next
         Board.InjuryShown = False
         Board.ApplyOptions()
         With Board.ScoreboardControl
