@@ -22,11 +22,10 @@ Namespace Handlers
         Public Event TimeChanged(ByVal NewTime As TimeSpan, ByVal Reason As TimeChangedReason)
 
         Private m_MaxTime As TimeSpan
-        Private m_Base As TimeSpan
-        Private m_Watch As New Diagnostics.Stopwatch
+        ''' <summary>Counts the real elapsed time; the handler keeps what it gives within range.</summary>
+        Private m_Keeper As New TimeKeeper With {.Direction = TimeKeeper.CountDirectionEnum.Down}
         Private m_Enabled As Boolean = True
         Private m_AllowUserEntry As Boolean = True
-        Private m_CountDirection As TimeKeeper.CountDirectionEnum = TimeKeeper.CountDirectionEnum.Down
         Private m_CountUpToTime As TimeSpan
         Private m_DecimalsUnderMinute As Integer
         Private m_LEDs As New List(Of LEDTime)
@@ -45,14 +44,8 @@ Namespace Handlers
         ''' <summary>Setting it keeps it within zero..MaxTime and raises TimeChanged when it changes.</summary>
         Public Property Time() As TimeSpan
             Get
-                If Not m_Watch.IsRunning Then Return m_Base
-                Dim Current As TimeSpan
-                If m_CountDirection = TimeKeeper.CountDirectionEnum.Down Then
-                    Current = m_Base - m_Watch.Elapsed
-                Else
-                    Current = m_Base + m_Watch.Elapsed
-                    If Current > m_CountUpToTime Then Current = m_CountUpToTime
-                End If
+                Dim Current As TimeSpan = m_Keeper.ClockTime
+                If m_Keeper.Running AndAlso m_Keeper.Direction = TimeKeeper.CountDirectionEnum.Up AndAlso Current > m_CountUpToTime Then Current = m_CountUpToTime
                 Return Kept(Current)
             End Get
             Set(ByVal value As TimeSpan)
@@ -63,13 +56,13 @@ Namespace Handlers
         ''' <summary>Starting or stopping raises RunningChanged.</summary>
         Public Property Running() As Boolean
             Get
-                Return m_Watch.IsRunning
+                Return m_Keeper.Running
             End Get
             Set(ByVal value As Boolean)
-                If value = m_Watch.IsRunning Then Exit Property
-                m_Base = Time
-                m_Watch.Reset()
-                If value Then m_Watch.Start()
+                If value = m_Keeper.Running Then Exit Property
+                Dim Current As TimeSpan = Time
+                m_Keeper.Running = value
+                m_Keeper.ClockTime = Current
                 RaiseEvent RunningChanged(value)
             End Set
         End Property
@@ -97,12 +90,12 @@ Namespace Handlers
 
         Public Property CountDirection() As TimeKeeper.CountDirectionEnum
             Get
-                Return m_CountDirection
+                Return m_Keeper.Direction
             End Get
             Set(ByVal value As TimeKeeper.CountDirectionEnum)
-                m_Base = Time
-                If m_Watch.IsRunning Then m_Watch.Restart()
-                m_CountDirection = value
+                Dim Current As TimeSpan = Time
+                m_Keeper.Direction = value
+                m_Keeper.ClockTime = Current
             End Set
         End Property
 
@@ -137,12 +130,12 @@ Namespace Handlers
         ''' TimeTicked with the time, the stopping tick included. Then writes the LEDs.
         ''' </summary>
         Public Sub UpdateDisplay()
-            If m_Watch.IsRunning Then
+            If m_Keeper.Running Then
                 Dim Current As TimeSpan = Time
-                If (m_CountDirection = TimeKeeper.CountDirectionEnum.Down AndAlso Current <= TimeSpan.Zero) OrElse _
-                   (m_CountDirection = TimeKeeper.CountDirectionEnum.Up AndAlso Current >= m_CountUpToTime) Then
-                    m_Base = Current
-                    m_Watch.Reset()
+                If (m_Keeper.Direction = TimeKeeper.CountDirectionEnum.Down AndAlso Current <= TimeSpan.Zero) OrElse _
+                   (m_Keeper.Direction = TimeKeeper.CountDirectionEnum.Up AndAlso Current >= m_CountUpToTime) Then
+                    m_Keeper.Running = False
+                    m_Keeper.ClockTime = Current
                     RaiseEvent RunningChanged(False)
                 End If
                 RaiseEvent TimeTicked(Current)
@@ -159,8 +152,7 @@ Namespace Handlers
         Private Sub SetTime(ByVal NewTime As TimeSpan, ByVal Reason As TimeChangedReason)
             NewTime = Kept(NewTime)
             Dim Changed As Boolean = NewTime <> Time
-            m_Base = NewTime
-            If m_Watch.IsRunning Then m_Watch.Restart()
+            m_Keeper.ClockTime = NewTime
             ShowTime()
             If Changed OrElse Reason = TimeChangedReason.UserEntry Then RaiseEvent TimeChanged(NewTime, Reason)
         End Sub
@@ -179,7 +171,7 @@ Namespace Handlers
         ''' zero), counting up it rounds down.
         ''' </summary>
         Private Function TimeText(ByVal Value As TimeSpan) As String
-            Dim RoundUp As Boolean = m_CountDirection = TimeKeeper.CountDirectionEnum.Down
+            Dim RoundUp As Boolean = m_Keeper.Direction = TimeKeeper.CountDirectionEnum.Down
             If m_DecimalsUnderMinute = 1 Then
                 Dim Tenths As Long = Units(Value, TimeSpan.TicksPerSecond \ 10, RoundUp)
                 If Tenths < 600 Then Return CStr(Tenths \ 10) & "." & CStr(Tenths Mod 10)
