@@ -289,6 +289,25 @@ Public Class JobsTests
     End Sub
 
     <Fact>
+    Public Sub InjuryPanelShownFirstInFullScreenFillsTheScreen()
+        UiThread.Run(Sub()
+                         Dim Board = UiThread.Fresh()
+                         ' A panel not shown yet, joined to the scoreboard as its designer joins InjuryControl.
+                         Dim Injury As New ucInjury With {.Dock = DockStyle.Fill, .Size = New Size(952, 532), .Visible = False}
+                         Board.Controls.Add(Injury)
+                         UiThread.Press(Board.ScoreboardControl, Keys.F11)
+                         Injury.Visible = True
+                         UiThread.Pump(100)
+                         ' The visitor's clocks end as far from the right edge as the home clocks start from the left.
+                         Dim Margins As Integer() = {Board.ClientSize.Width - Injury.ledtBloodV.Right - Injury.ledtBloodH.Left, Board.ClientSize.Height - Injury.ledtRecoveryV.Bottom}
+                         Injury.Dispose()
+                         UiThread.Press(Board.ScoreboardControl, Keys.F11)
+                         Assert.InRange(Margins(0), -3, 3)
+                         Assert.InRange(Margins(1), 0, 20)
+                     End Sub)
+    End Sub
+
+    <Fact>
     Public Sub NewMatchResetsTheBoutAndKeepsTeamScoresMatchAndWeight()
         UiThread.Run(Sub()
                          Dim Board = UiThread.Fresh()

@@ -37,9 +37,14 @@ Namespace Common
         ''' </summary>
         Public Sub RecordProps()
             m_Size = m_Container.ClientSize
-            ' A container docked to fill its parent may not be laid out yet (a form's Load comes
-            ' first): its size is then the parent's.
-            If m_Container.Dock = DockStyle.Fill AndAlso m_Container.Parent IsNot Nothing Then m_Size = m_Container.Parent.ClientSize
+            ' A container docked to fill its parent scales itself as it is made, and then gets its
+            ' designer size from the parent, unscaled until it is first laid out, whatever size the
+            ' parent has by then: its children's layout is made for the size a new one has.
+            If m_Container.Dock = DockStyle.Fill Then
+                Using Made As Control = CType(Activator.CreateInstance(m_Container.GetType()), Control)
+                    m_Size = Made.ClientSize
+                End Using
+            End If
             m_Controls.Clear()
             m_Shapes.Clear()
             For Each Child As Control In m_Container.Controls
