@@ -7,8 +7,8 @@ Imports System.Drawing.Printing
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
 
     ''' <summary>
-    ''' Prints a picture of a form, scaled to fit one page, with the given printer settings and
-    ''' print action.
+    ''' Prints a picture of a form's client area, scaled to fit one page, with the given printer
+    ''' settings.
     ''' </summary>
     Public Class PrintForm
         Inherits Component
@@ -16,13 +16,11 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         ''' <summary>Which part of the form is printed.</summary>
         Public Enum PrintOption
             ClientAreaOnly
-            FullWindow
         End Enum
 
         Public Property DocumentName As String = "document"
         Public Property Form As System.Windows.Forms.Form
         Public Property PrintAction As PrintAction = PrintAction.PrintToPrinter
-        ''' <summary>Nothing (the designer's resource may be absent) prints with new default settings.</summary>
         Public Property PrinterSettings As PrinterSettings
         Public Property PrintFileName As String
 
@@ -33,33 +31,18 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         End Sub
 
         ''' <summary>
-        ''' Captures the form (only its client area for ClientAreaOnly) and prints it on one page.
+        ''' Captures the form's client area and prints it on one page to the printer.
         ''' </summary>
         Public Sub Print(ByVal frm As System.Windows.Forms.Form, ByVal opt As PrintOption)
-            mImage = Capture(frm, opt)
+            mImage = Capture(frm)
             Try
                 Using doc As New PrintDocument
-                    If PrinterSettings Is Nothing Then PrinterSettings = New PrinterSettings
                     doc.PrinterSettings = PrinterSettings
                     doc.DefaultPageSettings = PrinterSettings.DefaultPageSettings
                     doc.DocumentName = DocumentName
                     AddHandler doc.PrintPage, AddressOf Doc_PrintPage
-                    Select Case PrintAction
-                        Case PrintAction.PrintToPreview
-                            doc.PrintController = New PreviewPrintController
-                            Using dlg As New PrintPreviewDialog
-                                dlg.Document = doc
-                                dlg.ShowDialog(frm)
-                            End Using
-                        Case PrintAction.PrintToFile
-                            PrinterSettings.PrintToFile = True
-                            PrinterSettings.PrintFileName = PrintFileName
-                            doc.PrintController = New StandardPrintController
-                            doc.Print()
-                        Case Else
-                            doc.PrintController = New StandardPrintController
-                            doc.Print()
-                    End Select
+                    doc.PrintController = New StandardPrintController
+                    doc.Print()
                 End Using
             Finally
                 mImage.Dispose()
@@ -70,17 +53,16 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         ''' <summary>
         ''' DrawToBitmap of the whole window, with the visible child controls drawn over it back to
         ''' front (Mono's DrawToBitmap leaves them out; where it draws them, they are drawn again
-        ''' alike); for ClientAreaOnly the client area is then cut out (where the window image holds
-        ''' no frame, as under Mono, the client area starts at 0,0).
+        ''' alike); the client area is then cut out (where the window image holds no frame, as
+        ''' under Mono, the client area starts at 0,0).
         ''' </summary>
-        Private Shared Function Capture(ByVal f As System.Windows.Forms.Form, ByVal opt As PrintOption) As Bitmap
+        Private Shared Function Capture(ByVal f As System.Windows.Forms.Form) As Bitmap
             Dim whole As New Bitmap(f.Width, f.Height)
             f.DrawToBitmap(whole, New Rectangle(Point.Empty, f.Size))
             Dim origin As Point = f.PointToScreen(Point.Empty)
             Dim offset As New Point(origin.X - f.Left, origin.Y - f.Top)
             If offset.X < 0 OrElse offset.Y < 0 OrElse offset.X + f.ClientSize.Width > whole.Width OrElse offset.Y + f.ClientSize.Height > whole.Height Then offset = Point.Empty
             DrawChildren(f, whole, New Point(offset.X - origin.X, offset.Y - origin.Y))
-            If opt = PrintOption.FullWindow Then Return whole
             Dim client As Bitmap = whole.Clone(New Rectangle(offset, f.ClientSize), whole.PixelFormat)
             whole.Dispose()
             Return client

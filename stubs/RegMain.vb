@@ -27,16 +27,13 @@ Namespace MD.Registration
         ''' <summary>The forms that show the "unregistered copy" notice of VerifyRegDuringRun.</summary>
         Public ReadOnly Property UnlicensedNoticeContainers As New List(Of Control)
 
-        Private ReadOnly mLowerCodes As New List(Of Long)
-        Private ReadOnly mSiteLicenseCodes As New Dictionary(Of Long, Long)
         Private mTrial As Boolean
 
+        ''' <summary>Nothing is registered, so the program's codes are not kept.</summary>
         Public Sub AddLowerProgramCode(ByVal code As Long)
-            mLowerCodes.Add(code)
         End Sub
 
         Public Sub AddSiteLicenseProgramCode(ByVal code As Long, ByVal count As Integer, ByVal lowerCode As Long)
-            mSiteLicenseCodes(code) = lowerCode
         End Sub
 
         ''' <summary>An unregistered copy may run as a trial without limit.</summary>

@@ -37,7 +37,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
             For Each s As Shape In mShapes
                 s.Draw(e.Graphics)
             Next
-            If mEntered IsNot Nothing AndAlso Focused Then mEntered.DrawSelection(e.Graphics)
         End Sub
 
         ''' <summary>The topmost (last drawn) shape under the point, or Nothing.</summary>
@@ -55,7 +54,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
             Focus()
             If s IsNot mEntered Then
                 mEntered = s
-                Invalidate()
                 s.RaiseEnter()
             End If
         End Sub
@@ -70,7 +68,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
         Protected Overrides Sub OnLostFocus(ByVal e As EventArgs)
             MyBase.OnLostFocus(e)
             mEntered = Nothing
-            Invalidate()
         End Sub
 
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)

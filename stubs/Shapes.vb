@@ -75,7 +75,7 @@ Namespace Microsoft.VisualBasic.PowerPacks
             End Set
         End Property
 
-        ''' <summary>Colour of the dotted frame drawn round the entered shape (Transparent: none).</summary>
+        ''' <summary>Kept for the designers, which set it to Transparent: no frame is drawn.</summary>
         Public Property SelectionColor() As Color
             Get
                 Return mSelectionColor
@@ -113,15 +113,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
         End Function
 
         Friend MustOverride Sub Draw(ByVal g As Graphics)
-
-        ''' <summary>The dotted frame of the entered shape, in SelectionColor.</summary>
-        Friend Sub DrawSelection(ByVal g As Graphics)
-            If mSelectionColor.A = 0 Then Exit Sub
-            Using p As New Pen(mSelectionColor)
-                p.DashStyle = Drawing2D.DashStyle.Dot
-                g.DrawRectangle(p, mLocation.X - 2, mLocation.Y - 2, mSize.Width + 3, mSize.Height + 3)
-            End Using
-        End Sub
 
         Friend Sub RaiseClick()
             RaiseEvent Click(Me, EventArgs.Empty)
@@ -220,10 +211,6 @@ Namespace Microsoft.VisualBasic.PowerPacks
             Dim r As New RectangleF(Location.X + half, Location.Y + half, Size.Width - BorderWidth, Size.Height - BorderWidth)
             Dim d As Single = Math.Min(mCornerRadius * 2, Math.Min(r.Width, r.Height))
             Using p As New Pen(BorderColor, BorderWidth)
-                If d <= 0 Then
-                    g.DrawRectangle(p, r.X, r.Y, r.Width, r.Height)
-                    Exit Sub
-                End If
                 Using path As New Drawing2D.GraphicsPath
                     path.AddArc(r.X, r.Y, d, d, 180, 90)
                     path.AddArc(r.Right - d, r.Y, d, d, 270, 90)

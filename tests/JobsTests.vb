@@ -4,6 +4,7 @@ Imports Wrestling_Scoreboard_Pro
 ''' The operator's jobs, each through the program's own forms as frmScoreboard's default instance
 ''' joins them, from the defaults.
 ''' </summary>
+<Collection("Forms")>
 Public Class JobsTests
 
     ''' <summary>
@@ -206,7 +207,12 @@ Public Class JobsTests
                          Assert.True(Panel.lblTimeout.Visible)
                          UiThread.Pump(200)
                          Assert.Equal("0:01", Panel.ledtPeriodTime.Text)
-                         UiThread.Pump(1100)
+                         ' Neither clock takes a time typed during the timeout.
+                         Panel.ledtPeriodTime.Select()
+                         For Each Key As Keys In {Keys.D5, Keys.Return}
+                             UiThread.Press(Panel.ledtPeriodTime, Key)
+                         Next
+                         UiThread.Pump(1000)
                          Assert.False(Panel.lblTimeout.Visible)
                          Assert.Matches("^1:59$|^2:00$", Panel.ledtPeriodTime.Text)
 
@@ -358,11 +364,15 @@ Public Class JobsTests
                          UiThread.Press(Controller.ScoreboardController, Keys.F11)
                          Assert.Equal(FormBorderStyle.Sizable, Controller.FormBorderStyle)
 
+                         ' Closed in full screen, it keeps the bounds from before.
                          Board.Bounds = New Rectangle(40, 30, 700, 420)
+                         Before = Board.Bounds
+                         UiThread.Press(Board.ScoreboardControl, Keys.F11)
                          UiThread.CallProtected(Board, "OnFormClosed", New FormClosedEventArgs(CloseReason.UserClosing))
+                         UiThread.Press(Board.ScoreboardControl, Keys.F11)
                          Dim Restarted As New Form With {.StartPosition = FormStartPosition.Manual}
                          Assert.True(New MD.Common.WindowState("Wrestling Collegiate Scoreboard", "Scoreboard", Restarted).Load())
-                         Assert.Equal(Board.Bounds, Restarted.Bounds)
+                         Assert.Equal(Before, Restarted.Bounds)
                          Restarted.Dispose()
                      End Sub)
     End Sub
@@ -394,6 +404,7 @@ Public Class JobsTests
                          Next
                          Assert.True(New Rectangle(Panel.shpInner.Location, Panel.shpInner.Size).Contains(Panel.ledtPeriodTime.Bounds))
                          Assert.True(TextRenderer.MeasureText(Panel.lblTeamNameHome.Text, Panel.lblTeamNameHome.Font).Width <= Panel.lblTeamNameHome.Width)
+                         Assert.Equal(Panel.lblTeamNameHome.Font.Size, Panel.lblTeamNameVisitor.Font.Size)
                          Board.ClientSize = New Size(1000, 560)
                          UiThread.Pump(100)
                          Assert.True(Panel.ledtPeriodTime.FontSize > 100)

@@ -1,3 +1,4 @@
+<Collection("Forms")>
 Public Class StartTests
 
     <Fact>

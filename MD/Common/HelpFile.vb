@@ -24,10 +24,6 @@ Namespace Common
                 m_Window.Activate()
                 Exit Sub
             End If
-            If Not IO.File.Exists(m_Path) Then
-                MsgBox("The help file was not found: " & m_Path, MsgBoxStyle.Exclamation, m_Title)
-                Exit Sub
-            End If
             m_Window = New Form With {.Text = m_Title, .Icon = m_Icon, .ShowInTaskbar = False, .Size = New Size(640, 480)}
             Dim Box As New RichTextBox With {.Dock = DockStyle.Fill, .ReadOnly = True}
             m_Window.Controls.Add(Box)

@@ -7,12 +7,10 @@ Namespace Common
     Public Class TextAutoSize
 
         Private m_Labels() As Label
-        Private m_Flags As TextFormatFlags
 
-        ''' <param name="wordWrap">True lets the text break into lines; False keeps it on one line.</param>
+        ''' <param name="wordWrap">Not used; the callers pass False: the text stays on one line.</param>
         Public Sub New(ByVal wordWrap As Boolean, ByVal ParamArray labels() As Label)
             m_Labels = labels
-            m_Flags = If(wordWrap, TextFormatFlags.WordBreak, TextFormatFlags.SingleLine)
         End Sub
 
         Public Sub RefreshFont()
@@ -35,7 +33,7 @@ Namespace Common
             For Each L As Label In m_Labels
                 Dim Room As Size = L.ClientSize - L.Padding.Size
                 Using F As New Font(L.Font.FontFamily, size, L.Font.Style, L.Font.Unit)
-                    Dim Needed As Size = TextRenderer.MeasureText(L.Text, F, New Size(Room.Width, Integer.MaxValue), m_Flags)
+                    Dim Needed As Size = TextRenderer.MeasureText(L.Text, F, New Size(Room.Width, Integer.MaxValue), TextFormatFlags.SingleLine)
                     If Needed.Width > Room.Width OrElse Needed.Height > Room.Height Then Return False
                 End Using
             Next

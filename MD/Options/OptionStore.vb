@@ -230,41 +230,39 @@ Namespace Options
         End Sub
 
         ''' <summary>
-        ''' Reads every declared option from HKEY_CURRENT_USER\Software\appName. An option with
-        ''' nothing stored, a value of the wrong type, or a disallowed key gets its default.
+        ''' Reads every declared option from HKEY_CURRENT_USER\Software\appName, as SaveToRegistry
+        ''' writes it. An option with nothing stored, or a disallowed key, gets its default.
         ''' </summary>
         Public Sub LoadFromRegistry(ByVal appName As String)
             Using regKey As RegistryKey = Registry.CurrentUser.OpenSubKey("Software\" & appName)
                 For Each name As String In m_Keys.Names
                     m_Keys.Values(name) = m_Keys.DefaultOf(name)
                     Dim stored As Object = StoredValue(regKey, "Key_" & name)
-                    If TypeOf stored Is Integer Then Key(name) = CType(stored, Keys)
+                    If stored IsNot Nothing Then Key(name) = CType(stored, Keys)
                 Next
                 For Each name As String In m_Colors.Names
                     Dim stored As Object = StoredValue(regKey, "Color_" & name)
-                    Color(name) = If(TypeOf stored Is Integer, Drawing.Color.FromArgb(CInt(stored)), m_Colors.DefaultOf(name))
+                    Color(name) = If(stored Is Nothing, m_Colors.DefaultOf(name), Drawing.Color.FromArgb(CInt(stored)))
                 Next
                 For Each name As String In m_Texts.Names
                     Dim stored As Object = StoredValue(regKey, "Text_" & name)
-                    Text(name) = If(TypeOf stored Is String, CStr(stored), m_Texts.DefaultOf(name))
+                    Text(name) = If(stored Is Nothing, m_Texts.DefaultOf(name), CStr(stored))
                 Next
                 For Each name As String In m_Times.Names
                     Dim stored As Object = StoredValue(regKey, "Time_" & name)
-                    Dim storedTime As TimeSpan
-                    If Not (TypeOf stored Is String AndAlso TimeSpan.TryParse(CStr(stored), Globalization.CultureInfo.InvariantCulture, storedTime)) Then storedTime = m_Times.DefaultOf(name)
-                    Time(name) = storedTime
+                    Time(name) = If(stored Is Nothing, m_Times.DefaultOf(name), TimeSpan.Parse(CStr(stored), Globalization.CultureInfo.InvariantCulture))
                 Next
                 For Each name As String In m_Sounds.Names
                     Dim stored As Object = StoredValue(regKey, "Sound_" & name)
-                    Sound(name) = If(TypeOf stored Is String, CStr(stored), m_Sounds.DefaultOf(name))
+                    Sound(name) = If(stored Is Nothing, m_Sounds.DefaultOf(name), CStr(stored))
                 Next
                 For Each name As String In m_DigitTypes.Names
                     Dim stored As Object = StoredValue(regKey, "DigitType_" & name)
-                    DigitType(name) = If(IsEnumValue(stored, GetType(LED.LEDTypeEnum)), CType(stored, LED.LEDTypeEnum), m_DigitTypes.DefaultOf(name))
+                    DigitType(name) = If(stored Is Nothing, m_DigitTypes.DefaultOf(name), CType(stored, LED.LEDTypeEnum))
                 Next
                 For Each name As String In m_ClockDirections.Names
                     Dim stored As Object = StoredValue(regKey, "ClockDirection_" & name)
-                    ClockDirection(name) = If(IsEnumValue(stored, GetType(Timing.TimeKeeper.CountDirectionEnum)), CType(stored, Timing.TimeKeeper.CountDirectionEnum), m_ClockDirections.DefaultOf(name))
+                    ClockDirection(name) = If(stored Is Nothing, m_ClockDirections.DefaultOf(name), CType(stored, Timing.TimeKeeper.CountDirectionEnum))
                 Next
             End Using
         End Sub
@@ -273,10 +271,6 @@ Namespace Options
         Private Shared Function StoredValue(ByVal regKey As RegistryKey, ByVal valueName As String) As Object
             If regKey Is Nothing Then Return Nothing
             Return regKey.GetValue(valueName)
-        End Function
-
-        Private Shared Function IsEnumValue(ByVal stored As Object, ByVal enumType As Type) As Boolean
-            Return TypeOf stored Is Integer AndAlso [Enum].IsDefined(enumType, stored)
         End Function
 
 #End Region
