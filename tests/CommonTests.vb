@@ -1,6 +1,5 @@
 Imports MD.Common
 
-<Collection("Forms")>
 Public Class CommonTests
 
     <Fact>

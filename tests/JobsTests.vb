@@ -4,7 +4,6 @@ Imports Wrestling_Scoreboard_Pro
 ''' The operator's jobs, each through the program's own forms as frmScoreboard's default instance
 ''' joins them, from the defaults.
 ''' </summary>
-<Collection("Forms")>
 Public Class JobsTests
 
     ''' <summary>

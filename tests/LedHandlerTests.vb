@@ -2,7 +2,6 @@ Imports MD.LED
 Imports MD.Handlers
 Imports MD.Timing
 
-<Collection("Forms")>
 Public Class LedHandlerTests
 
     <Fact>

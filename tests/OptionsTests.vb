@@ -1,7 +1,6 @@
 Imports MD.Options
 Imports Microsoft.Win32
 
-<Collection("Forms")>
 Public Class OptionsTests
     Implements IDisposable
 

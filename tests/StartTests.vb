@@ -1,4 +1,3 @@
-<Collection("Forms")>
 Public Class StartTests
 
     <Fact>

@@ -3,30 +3,12 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Every test class is in this collection, so that the forms' thread is ended once the last test
-''' has run.
-''' </summary>
-<CollectionDefinition("Forms")>
-Public Class FormsCollection
-    Implements ICollectionFixture(Of FormsThreadEnd)
-End Class
-
-Public Class FormsThreadEnd
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        UiThread.Shutdown()
-    End Sub
-End Class
-
-''' <summary>
 ''' Runs the program's forms on one thread with a message loop, as the program itself does: the
 ''' forms' default instances belong to the thread that made them.
 ''' </summary>
 Friend Module UiThread
 
     Private m_Host As Control
-    Private m_Thread As Thread
     Private m_Started As Boolean
 
     ''' <summary>What the scoreboard showed once it had started: splash shown, period, clock, scores, names, help windows.</summary>
@@ -54,7 +36,6 @@ Friend Module UiThread
             T.IsBackground = True
             T.Start()
             Ready.WaitOne()
-            m_Thread = T
             If StartFailure IsNot Nothing Then
                 m_Host = Nothing
                 Throw New InvalidOperationException("The forms' thread did not start", StartFailure)
@@ -69,16 +50,6 @@ Friend Module UiThread
                           End Try
                       End Sub)
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
-    End Sub
-
-    ''' <summary>
-    ''' Closes the forms, as the program does on its way out, and ends their thread: Mono could
-    ''' crash ending the test host while the thread was still in its message loop.
-    ''' </summary>
-    Friend Sub Shutdown()
-        If m_Host Is Nothing Then Exit Sub
-        m_Host.Invoke(Sub() Application.Exit())
-        m_Thread.Join(5000)
     End Sub
 
     ''' <summary>Lets the message loop run for the given time (timers tick, events arrive).</summary>

@@ -24,10 +24,21 @@ Namespace Common
             If Ready() Then m_Player.Play()
         End Sub
 
+        ''' <summary>
+        ''' Plays the file over and over, on a thread of its own, until StopPlaying or the next
+        ''' play: Mono's PlayLooping loses a Stop that comes before its loop has started, and then
+        ''' plays on for good.
+        ''' </summary>
         Public Sub PlayLooping()
             If Not Ready() Then Exit Sub
-            m_Player.PlayLooping()
+            Dim Player As System.Media.SoundPlayer = m_Player
             m_Looping = True
+            Dim Looper As New Threading.Thread(Sub()
+                                                   Do While m_Looping AndAlso Player Is m_Player
+                                                       Player.PlaySync()
+                                                   Loop
+                                               End Sub) With {.IsBackground = True}
+            Looper.Start()
         End Sub
 
         Public Sub StopPlaying()
