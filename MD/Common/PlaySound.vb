@@ -42,8 +42,8 @@ Namespace Common
         End Sub
 
         Public Sub StopPlaying()
-            m_Player.Stop()
             m_Looping = False
+            m_Player.Stop()
         End Sub
 
         ''' <summary>
