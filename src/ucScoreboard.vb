@@ -575,7 +575,7 @@ Friend Class ucScoreboard
         'Sync the frmController screen
         frmController.ScoreboardController.MyHighlight.SelectedElement()
 
-        frmScoreboard.InjuryControl.MyHighlight.HideHighlight = frmController.Visible
+        frmScoreboard.InjuryControl.MyHighlight.HideHighlight = blnShowControlScreen
         frmScoreboard.InjuryControl.MyHighlight.SelectedElement()
         frmController.InjuryController.MyHighlight.SelectedElement()
 
@@ -761,7 +761,7 @@ Friend Class ucScoreboard
 
     Protected Overrides Sub ScaleControl(ByVal factor As System.Drawing.SizeF, ByVal specified As System.Windows.Forms.BoundsSpecified)
         ' Power Packs shapes are scaled by hand before the base scaling of the controls.
-        ScaleShapes(Me.ShapeContainer1, MyBase.AutoScaleFactor, specified)
+        ScaleShapes(Me.ShapeContainer1, factor, specified)
         MyBase.ScaleControl(factor, specified)
     End Sub
 

@@ -288,7 +288,7 @@ Partial Friend Class ucScoreboardController
     Protected Overrides Sub ScaleControl(ByVal factor As System.Drawing.SizeF, ByVal specified As System.Windows.Forms.BoundsSpecified)
 
         ' Scale the shapes collection
-        MD.Common.CommonFunctions.ScaleShapes(Me.ShapeContainer1, Me.AutoScaleFactor, specified)
+        MD.Common.CommonFunctions.ScaleShapes(Me.ShapeContainer1, factor, specified)
 
         MyBase.ScaleControl(factor, specified)
 

@@ -23,10 +23,11 @@ Namespace Common
 
         ''' <summary>
         ''' Scales the locations and sizes of the shapes, which are not controls, whole, as the
-        ''' control scaling does for child controls, whichever of the container's own bounds are
-        ''' specified.
+        ''' control scaling does for child controls: only when the container's size is scaled, as
+        ''' a scaling that only moves the container leaves its children as they are.
         ''' </summary>
         Public Sub ScaleShapes(ByVal shapeContainer As ShapeContainer, ByVal factor As SizeF, ByVal specified As BoundsSpecified)
+            If (specified And BoundsSpecified.Size) = 0 Then Exit Sub
             For Each S As Shape In shapeContainer.Shapes
                 S.Location = New Point(CInt(S.Location.X * factor.Width), CInt(S.Location.Y * factor.Height))
                 S.Size = New Size(CInt(S.Size.Width * factor.Width), CInt(S.Size.Height * factor.Height))
