@@ -2,7 +2,7 @@ Option Explicit On
 
 Friend Class frmController
 
-    Private m_oWindowState As GALRARIX.Common.WindowState
+    Private m_oWindowState As MD.Common.WindowState
     Private Const cWindowName As String = "Control"
 
     Private Sub frmController_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -35,7 +35,7 @@ Friend Class frmController
 
     Private Sub frmController_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ScoreboardController.RecordProps()
-        m_oWindowState = New GALRARIX.Common.WindowState("Wrestling Collegiate Scoreboard", cWindowName, Me)
+        m_oWindowState = New MD.Common.WindowState("Wrestling Collegiate Scoreboard", cWindowName, Me)
         ' The state object is always created, so F11 works even when restoring is off.
         If SaveWindowState() Then
             m_oWindowState.Load()

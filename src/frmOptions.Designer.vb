@@ -26,81 +26,81 @@ Partial Class frmOptions
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmOptions))
         Me.TabControl1 = New System.Windows.Forms.TabControl
         Me.TabPage1 = New System.Windows.Forms.TabPage
-        Me.ksTimeOut = New GALRARIX.Options.KeySelect
+        Me.ksTimeOut = New MD.Options.KeySelect
         Me.btnPrintForm = New System.Windows.Forms.Button
-        Me.ksGameClockSwitch = New GALRARIX.Options.KeySelect
-        Me.ksShowHideInjury = New GALRARIX.Options.KeySelect
-        Me.ksNoAdvantage = New GALRARIX.Options.KeySelect
+        Me.ksGameClockSwitch = New MD.Options.KeySelect
+        Me.ksShowHideInjury = New MD.Options.KeySelect
+        Me.ksNoAdvantage = New MD.Options.KeySelect
         Me.Label7 = New System.Windows.Forms.Label
         Me.Label6 = New System.Windows.Forms.Label
-        Me.ksRecoveryVisitor = New GALRARIX.Options.KeySelect
-        Me.ksInjuryVisitor = New GALRARIX.Options.KeySelect
-        Me.ksBloodVisitor = New GALRARIX.Options.KeySelect
-        Me.ksRecoveryHome = New GALRARIX.Options.KeySelect
-        Me.ksInjuryHome = New GALRARIX.Options.KeySelect
-        Me.ksBloodHome = New GALRARIX.Options.KeySelect
+        Me.ksRecoveryVisitor = New MD.Options.KeySelect
+        Me.ksInjuryVisitor = New MD.Options.KeySelect
+        Me.ksBloodVisitor = New MD.Options.KeySelect
+        Me.ksRecoveryHome = New MD.Options.KeySelect
+        Me.ksInjuryHome = New MD.Options.KeySelect
+        Me.ksBloodHome = New MD.Options.KeySelect
         Me.btnResetKeys = New System.Windows.Forms.Button
-        Me.ksBuzzer = New GALRARIX.Options.KeySelect
-        Me.ksPeriodPlus1 = New GALRARIX.Options.KeySelect
-        Me.ksResetMatch = New GALRARIX.Options.KeySelect
-        Me.ksVisitorPlus1 = New GALRARIX.Options.KeySelect
-        Me.ksHomePlus1 = New GALRARIX.Options.KeySelect
-        Me.ksResetPeriodClock = New GALRARIX.Options.KeySelect
-        Me.ksStartStopPeriodClock = New GALRARIX.Options.KeySelect
+        Me.ksBuzzer = New MD.Options.KeySelect
+        Me.ksPeriodPlus1 = New MD.Options.KeySelect
+        Me.ksResetMatch = New MD.Options.KeySelect
+        Me.ksVisitorPlus1 = New MD.Options.KeySelect
+        Me.ksHomePlus1 = New MD.Options.KeySelect
+        Me.ksResetPeriodClock = New MD.Options.KeySelect
+        Me.ksStartStopPeriodClock = New MD.Options.KeySelect
         Me.Label1 = New System.Windows.Forms.Label
         Me.TabPage2 = New System.Windows.Forms.TabPage
         Me.Label2 = New System.Windows.Forms.Label
         Me.udSelectedThickness = New System.Windows.Forms.NumericUpDown
-        Me.csSelectedElement = New GALRARIX.Options.ColorSelect
-        Me.csPeriodTime = New GALRARIX.Options.ColorSelect
-        Me.csMatchNumber = New GALRARIX.Options.ColorSelect
-        Me.csScoresHome = New GALRARIX.Options.ColorSelect
-        Me.csNumberBackground = New GALRARIX.Options.ColorSelect
-        Me.csText = New GALRARIX.Options.ColorSelect
-        Me.csScoresVisitor = New GALRARIX.Options.ColorSelect
-        Me.csBackground = New GALRARIX.Options.ColorSelect
+        Me.csSelectedElement = New MD.Options.ColorSelect
+        Me.csPeriodTime = New MD.Options.ColorSelect
+        Me.csMatchNumber = New MD.Options.ColorSelect
+        Me.csScoresHome = New MD.Options.ColorSelect
+        Me.csNumberBackground = New MD.Options.ColorSelect
+        Me.csText = New MD.Options.ColorSelect
+        Me.csScoresVisitor = New MD.Options.ColorSelect
+        Me.csBackground = New MD.Options.ColorSelect
         Me.btnResetColors = New System.Windows.Forms.Button
         Me.TabPage3 = New System.Windows.Forms.TabPage
-        Me.tsPlayerNameVisitor = New GALRARIX.Options.TextSelect
-        Me.tsPlayerNameHome = New GALRARIX.Options.TextSelect
-        Me.tsTeamNameVisitor = New GALRARIX.Options.TextSelect
-        Me.tsTeamNameHome = New GALRARIX.Options.TextSelect
+        Me.tsPlayerNameVisitor = New MD.Options.TextSelect
+        Me.tsPlayerNameHome = New MD.Options.TextSelect
+        Me.tsTeamNameVisitor = New MD.Options.TextSelect
+        Me.tsTeamNameHome = New MD.Options.TextSelect
         Me.TabPage4 = New System.Windows.Forms.TabPage
-        Me.ssEndOfTimeout = New GALRARIX.Options.SoundSelect
-        Me.ssEndOfPeriod = New GALRARIX.Options.SoundSelect
-        Me.ssBuzzer = New GALRARIX.Options.SoundSelect
+        Me.ssEndOfTimeout = New MD.Options.SoundSelect
+        Me.ssEndOfPeriod = New MD.Options.SoundSelect
+        Me.ssBuzzer = New MD.Options.SoundSelect
         Me.TabPage6 = New System.Windows.Forms.TabPage
         Me.btnResetAllText = New System.Windows.Forms.Button
-        Me.tsRecoveryTimeLabel = New GALRARIX.Options.TextSelect
-        Me.tsInjuryTimeLabel = New GALRARIX.Options.TextSelect
-        Me.tsBloodTimeLabel = New GALRARIX.Options.TextSelect
-        Me.tsTimeAdvantage = New GALRARIX.Options.TextSelect
-        Me.tsWeight = New GALRARIX.Options.TextSelect
-        Me.tsPeriod = New GALRARIX.Options.TextSelect
-        Me.tsMatch = New GALRARIX.Options.TextSelect
+        Me.tsRecoveryTimeLabel = New MD.Options.TextSelect
+        Me.tsInjuryTimeLabel = New MD.Options.TextSelect
+        Me.tsBloodTimeLabel = New MD.Options.TextSelect
+        Me.tsTimeAdvantage = New MD.Options.TextSelect
+        Me.tsWeight = New MD.Options.TextSelect
+        Me.tsPeriod = New MD.Options.TextSelect
+        Me.tsMatch = New MD.Options.TextSelect
         Me.TabPage5 = New System.Windows.Forms.TabPage
-        Me.tsTimeOutLength = New GALRARIX.Options.TimeSelect
+        Me.tsTimeOutLength = New MD.Options.TimeSelect
         Me.chkSaveWindowState = New System.Windows.Forms.CheckBox
-        Me.cdsPeriodDirection = New GALRARIX.Options.ClockDirectionSelect
-        Me.tsRecoveryTime = New GALRARIX.Options.TimeSelect
-        Me.tsInjuryTime = New GALRARIX.Options.TimeSelect
+        Me.cdsPeriodDirection = New MD.Options.ClockDirectionSelect
+        Me.tsRecoveryTime = New MD.Options.TimeSelect
+        Me.tsInjuryTime = New MD.Options.TimeSelect
         Me.Label9 = New System.Windows.Forms.Label
         Me.Label10 = New System.Windows.Forms.Label
-        Me.tsBloodTime = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength2 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength7 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength3 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength4 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength6 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength5 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength8 = New GALRARIX.Options.TimeSelect
-        Me.tsPeriodLength9 = New GALRARIX.Options.TimeSelect
+        Me.tsBloodTime = New MD.Options.TimeSelect
+        Me.tsPeriodLength2 = New MD.Options.TimeSelect
+        Me.tsPeriodLength7 = New MD.Options.TimeSelect
+        Me.tsPeriodLength3 = New MD.Options.TimeSelect
+        Me.tsPeriodLength4 = New MD.Options.TimeSelect
+        Me.tsPeriodLength6 = New MD.Options.TimeSelect
+        Me.tsPeriodLength5 = New MD.Options.TimeSelect
+        Me.tsPeriodLength8 = New MD.Options.TimeSelect
+        Me.tsPeriodLength9 = New MD.Options.TimeSelect
         Me.Label5 = New System.Windows.Forms.Label
-        Me.dsDigitType = New GALRARIX.Options.DigitTypeSelect
+        Me.dsDigitType = New MD.Options.DigitTypeSelect
         Me.chkShowControlScreen = New System.Windows.Forms.CheckBox
         Me.Label4 = New System.Windows.Forms.Label
         Me.Label3 = New System.Windows.Forms.Label
-        Me.tsPeriodLength1 = New GALRARIX.Options.TimeSelect
+        Me.tsPeriodLength1 = New MD.Options.TimeSelect
         Me.btnOk = New System.Windows.Forms.Button
         Me.btnCancel = New System.Windows.Forms.Button
         Me.PrintForm1 = New Microsoft.VisualBasic.PowerPacks.Printing.PrintForm(Me.components)
@@ -948,7 +948,7 @@ Partial Class frmOptions
         Me.cdsPeriodDirection.BackColor = System.Drawing.Color.Transparent
         Me.cdsPeriodDirection.BoxWidth = CType(70, Long)
         Me.cdsPeriodDirection.ClockDirectionLabel = "Clock direction:"
-        Me.cdsPeriodDirection.ClockDirectionSetting = GALRARIX.Timing.TimeKeeper.CountDirectionEnum.Down
+        Me.cdsPeriodDirection.ClockDirectionSetting = MD.Timing.TimeKeeper.CountDirectionEnum.Down
         Me.cdsPeriodDirection.LabelWidth = CType(100, Long)
         Me.cdsPeriodDirection.Location = New System.Drawing.Point(435, 28)
         Me.cdsPeriodDirection.Name = "cdsPeriodDirection"
@@ -1189,7 +1189,7 @@ Partial Class frmOptions
         Me.dsDigitType.BoxWidth = CType(120, Long)
         Me.dsDigitType.DigitSize = CType(45, Long)
         Me.dsDigitType.DigitTypeLabel = "Digit type:"
-        Me.dsDigitType.DigitTypeSetting = GALRARIX.LED.LEDTypeEnum.Segments
+        Me.dsDigitType.DigitTypeSetting = MD.LED.LEDTypeEnum.Segments
         Me.dsDigitType.Location = New System.Drawing.Point(94, 56)
         Me.dsDigitType.Name = "dsDigitType"
         Me.dsDigitType.Size = New System.Drawing.Size(158, 55)
@@ -1309,79 +1309,79 @@ Partial Class frmOptions
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage4 As System.Windows.Forms.TabPage
     Friend WithEvents btnResetKeys As System.Windows.Forms.Button
-    Friend WithEvents ksBuzzer As GALRARIX.Options.KeySelect
-    Friend WithEvents ksPeriodPlus1 As GALRARIX.Options.KeySelect
-    Friend WithEvents ksResetMatch As GALRARIX.Options.KeySelect
-    Friend WithEvents ksVisitorPlus1 As GALRARIX.Options.KeySelect
-    Friend WithEvents ksHomePlus1 As GALRARIX.Options.KeySelect
-    Friend WithEvents ksResetPeriodClock As GALRARIX.Options.KeySelect
-    Friend WithEvents ksStartStopPeriodClock As GALRARIX.Options.KeySelect
+    Friend WithEvents ksBuzzer As MD.Options.KeySelect
+    Friend WithEvents ksPeriodPlus1 As MD.Options.KeySelect
+    Friend WithEvents ksResetMatch As MD.Options.KeySelect
+    Friend WithEvents ksVisitorPlus1 As MD.Options.KeySelect
+    Friend WithEvents ksHomePlus1 As MD.Options.KeySelect
+    Friend WithEvents ksResetPeriodClock As MD.Options.KeySelect
+    Friend WithEvents ksStartStopPeriodClock As MD.Options.KeySelect
     Friend WithEvents btnOk As System.Windows.Forms.Button
     Friend WithEvents btnCancel As System.Windows.Forms.Button
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents udSelectedThickness As System.Windows.Forms.NumericUpDown
-    Friend WithEvents csSelectedElement As GALRARIX.Options.ColorSelect
-    Friend WithEvents csPeriodTime As GALRARIX.Options.ColorSelect
-    Friend WithEvents csMatchNumber As GALRARIX.Options.ColorSelect
-    Friend WithEvents csScoresHome As GALRARIX.Options.ColorSelect
-    Friend WithEvents csNumberBackground As GALRARIX.Options.ColorSelect
-    Friend WithEvents csText As GALRARIX.Options.ColorSelect
-    Friend WithEvents csScoresVisitor As GALRARIX.Options.ColorSelect
-    Friend WithEvents csBackground As GALRARIX.Options.ColorSelect
+    Friend WithEvents csSelectedElement As MD.Options.ColorSelect
+    Friend WithEvents csPeriodTime As MD.Options.ColorSelect
+    Friend WithEvents csMatchNumber As MD.Options.ColorSelect
+    Friend WithEvents csScoresHome As MD.Options.ColorSelect
+    Friend WithEvents csNumberBackground As MD.Options.ColorSelect
+    Friend WithEvents csText As MD.Options.ColorSelect
+    Friend WithEvents csScoresVisitor As MD.Options.ColorSelect
+    Friend WithEvents csBackground As MD.Options.ColorSelect
     Friend WithEvents btnResetColors As System.Windows.Forms.Button
-    Friend WithEvents tsPlayerNameVisitor As GALRARIX.Options.TextSelect
-    Friend WithEvents tsPlayerNameHome As GALRARIX.Options.TextSelect
-    Friend WithEvents tsTeamNameVisitor As GALRARIX.Options.TextSelect
-    Friend WithEvents tsTeamNameHome As GALRARIX.Options.TextSelect
-    Friend WithEvents ssEndOfPeriod As GALRARIX.Options.SoundSelect
-    Friend WithEvents ssBuzzer As GALRARIX.Options.SoundSelect
+    Friend WithEvents tsPlayerNameVisitor As MD.Options.TextSelect
+    Friend WithEvents tsPlayerNameHome As MD.Options.TextSelect
+    Friend WithEvents tsTeamNameVisitor As MD.Options.TextSelect
+    Friend WithEvents tsTeamNameHome As MD.Options.TextSelect
+    Friend WithEvents ssEndOfPeriod As MD.Options.SoundSelect
+    Friend WithEvents ssBuzzer As MD.Options.SoundSelect
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
-    Friend WithEvents tsPeriodLength7 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength3 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength4 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength6 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength5 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength8 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength9 As GALRARIX.Options.TimeSelect
+    Friend WithEvents tsPeriodLength7 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength3 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength4 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength6 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength5 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength8 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength9 As MD.Options.TimeSelect
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents dsDigitType As GALRARIX.Options.DigitTypeSelect
+    Friend WithEvents dsDigitType As MD.Options.DigitTypeSelect
     Friend WithEvents chkShowControlScreen As System.Windows.Forms.CheckBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents tsPeriodLength1 As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsPeriodLength2 As GALRARIX.Options.TimeSelect
-    Friend WithEvents ksRecoveryHome As GALRARIX.Options.KeySelect
-    Friend WithEvents ksInjuryHome As GALRARIX.Options.KeySelect
-    Friend WithEvents ksBloodHome As GALRARIX.Options.KeySelect
-    Friend WithEvents ksRecoveryVisitor As GALRARIX.Options.KeySelect
-    Friend WithEvents ksInjuryVisitor As GALRARIX.Options.KeySelect
-    Friend WithEvents ksBloodVisitor As GALRARIX.Options.KeySelect
+    Friend WithEvents tsPeriodLength1 As MD.Options.TimeSelect
+    Friend WithEvents tsPeriodLength2 As MD.Options.TimeSelect
+    Friend WithEvents ksRecoveryHome As MD.Options.KeySelect
+    Friend WithEvents ksInjuryHome As MD.Options.KeySelect
+    Friend WithEvents ksBloodHome As MD.Options.KeySelect
+    Friend WithEvents ksRecoveryVisitor As MD.Options.KeySelect
+    Friend WithEvents ksInjuryVisitor As MD.Options.KeySelect
+    Friend WithEvents ksBloodVisitor As MD.Options.KeySelect
     Friend WithEvents Label7 As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents tsRecoveryTime As GALRARIX.Options.TimeSelect
-    Friend WithEvents tsInjuryTime As GALRARIX.Options.TimeSelect
+    Friend WithEvents tsRecoveryTime As MD.Options.TimeSelect
+    Friend WithEvents tsInjuryTime As MD.Options.TimeSelect
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
-    Friend WithEvents tsBloodTime As GALRARIX.Options.TimeSelect
-    Friend WithEvents ksNoAdvantage As GALRARIX.Options.KeySelect
-    Friend WithEvents ksShowHideInjury As GALRARIX.Options.KeySelect
-    Friend WithEvents ksGameClockSwitch As GALRARIX.Options.KeySelect
-    Friend WithEvents cdsPeriodDirection As GALRARIX.Options.ClockDirectionSelect
+    Friend WithEvents tsBloodTime As MD.Options.TimeSelect
+    Friend WithEvents ksNoAdvantage As MD.Options.KeySelect
+    Friend WithEvents ksShowHideInjury As MD.Options.KeySelect
+    Friend WithEvents ksGameClockSwitch As MD.Options.KeySelect
+    Friend WithEvents cdsPeriodDirection As MD.Options.ClockDirectionSelect
     Friend WithEvents btnPrintForm As System.Windows.Forms.Button
     Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog
     Friend WithEvents chkSaveWindowState As System.Windows.Forms.CheckBox
-    Friend WithEvents ksTimeOut As GALRARIX.Options.KeySelect
-    Friend WithEvents ssEndOfTimeout As GALRARIX.Options.SoundSelect
-    Friend WithEvents tsTimeOutLength As GALRARIX.Options.TimeSelect
+    Friend WithEvents ksTimeOut As MD.Options.KeySelect
+    Friend WithEvents ssEndOfTimeout As MD.Options.SoundSelect
+    Friend WithEvents tsTimeOutLength As MD.Options.TimeSelect
     Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents tsRecoveryTimeLabel As GALRARIX.Options.TextSelect
-    Friend WithEvents tsInjuryTimeLabel As GALRARIX.Options.TextSelect
-    Friend WithEvents tsBloodTimeLabel As GALRARIX.Options.TextSelect
-    Friend WithEvents tsTimeAdvantage As GALRARIX.Options.TextSelect
-    Friend WithEvents tsWeight As GALRARIX.Options.TextSelect
-    Friend WithEvents tsPeriod As GALRARIX.Options.TextSelect
-    Friend WithEvents tsMatch As GALRARIX.Options.TextSelect
+    Friend WithEvents tsRecoveryTimeLabel As MD.Options.TextSelect
+    Friend WithEvents tsInjuryTimeLabel As MD.Options.TextSelect
+    Friend WithEvents tsBloodTimeLabel As MD.Options.TextSelect
+    Friend WithEvents tsTimeAdvantage As MD.Options.TextSelect
+    Friend WithEvents tsWeight As MD.Options.TextSelect
+    Friend WithEvents tsPeriod As MD.Options.TextSelect
+    Friend WithEvents tsMatch As MD.Options.TextSelect
     Friend WithEvents btnResetAllText As System.Windows.Forms.Button
 
 End Class

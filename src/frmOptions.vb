@@ -8,12 +8,12 @@ Friend Class frmOptions
     ''' <summary>
     ''' Every handler writes here, so Cancel simply drops this copy.
     ''' </summary>
-    Private PageOptionStore As New GALRARIX.Options.OptionStore         ' local copies of the options
+    Private PageOptionStore As New MD.Options.OptionStore         ' local copies of the options
     ''' <summary>
     ''' Built with PageOptionStore, so key edits go into the local copy and not SBOptions.
     ''' </summary>
-    Private KeyT As New GALRARIX.Options.KeyTransfer(PageOptionStore)   ' Temp copies of the keys
-    Private ColorT As New GALRARIX.Options.ColorTransfer(PageOptionStore)   ' Temp copies of the colors
+    Private KeyT As New MD.Options.KeyTransfer(PageOptionStore)   ' Temp copies of the keys
+    Private ColorT As New MD.Options.ColorTransfer(PageOptionStore)   ' Temp copies of the colors
 #End Region
 
 #Region "Form fuction"
@@ -208,67 +208,67 @@ Friend Class frmOptions
     ''' <summary>
     ''' The sound handlers write only to the local store; each name must match the one read in Load.
     ''' </summary>
-    Private Sub ssBuzzer_SoundChanged(ByRef sender As GALRARIX.Options.SoundSelect, ByVal NewSound As String) Handles ssBuzzer.SoundChanged
+    Private Sub ssBuzzer_SoundChanged(ByRef sender As MD.Options.SoundSelect, ByVal NewSound As String) Handles ssBuzzer.SoundChanged
         PageOptionStore.Sound("Buzzer") = NewSound
     End Sub
 
-    Private Sub ssEndOfPeriod_SoundChanged(ByRef sender As GALRARIX.Options.SoundSelect, ByVal NewSound As String) Handles ssEndOfPeriod.SoundChanged
+    Private Sub ssEndOfPeriod_SoundChanged(ByRef sender As MD.Options.SoundSelect, ByVal NewSound As String) Handles ssEndOfPeriod.SoundChanged
         PageOptionStore.Sound("EndOfPeriod") = NewSound
     End Sub
 
     ''' <summary>
     ''' Sets the selector and does not write to the store directly.
     ''' </summary>
-    Private Sub ssBuzzer_DefaultClicked(ByRef sender As GALRARIX.Options.SoundSelect) Handles ssBuzzer.DefaultClicked
+    Private Sub ssBuzzer_DefaultClicked(ByRef sender As MD.Options.SoundSelect) Handles ssBuzzer.DefaultClicked
         ssBuzzer.Sound = PageOptionStore.SoundDefault("Buzzer")
     End Sub
 
-    Private Sub ssEndOfPeriod_DefaultClicked(ByRef sender As GALRARIX.Options.SoundSelect) Handles ssEndOfPeriod.DefaultClicked
+    Private Sub ssEndOfPeriod_DefaultClicked(ByRef sender As MD.Options.SoundSelect) Handles ssEndOfPeriod.DefaultClicked
         ssEndOfPeriod.Sound = PageOptionStore.SoundDefault("EndOfPeriod")
     End Sub
 #End Region
 
 #Region "Other settings"
 
-    Private Sub dsDigitType_DigitTypeChanged(ByRef sender As GALRARIX.Options.DigitTypeSelect, ByVal NewSetting As GALRARIX.LED.LEDTypeEnum) Handles dsDigitType.DigitTypeChanged
+    Private Sub dsDigitType_DigitTypeChanged(ByRef sender As MD.Options.DigitTypeSelect, ByVal NewSetting As MD.LED.LEDTypeEnum) Handles dsDigitType.DigitTypeChanged
         PageOptionStore.DigitType("DigitType") = NewSetting
     End Sub
 
 #Region "Period lengths"
 
-    Private Sub tsPeriodLength1_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength1.TimeChanged
+    Private Sub tsPeriodLength1_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength1.TimeChanged
         PageOptionStore.Time("PeriodLength1") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength2_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength2.TimeChanged
+    Private Sub tsPeriodLength2_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength2.TimeChanged
         PageOptionStore.Time("PeriodLength2") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength3_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength3.TimeChanged
+    Private Sub tsPeriodLength3_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength3.TimeChanged
         PageOptionStore.Time("PeriodLength3") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength4_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength4.TimeChanged
+    Private Sub tsPeriodLength4_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength4.TimeChanged
         PageOptionStore.Time("PeriodLength4") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength5_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength5.TimeChanged
+    Private Sub tsPeriodLength5_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength5.TimeChanged
         PageOptionStore.Time("PeriodLength5") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength6_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength6.TimeChanged
+    Private Sub tsPeriodLength6_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength6.TimeChanged
         PageOptionStore.Time("PeriodLength6") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength7_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength7.TimeChanged
+    Private Sub tsPeriodLength7_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength7.TimeChanged
         PageOptionStore.Time("PeriodLength7") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength8_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength8.TimeChanged
+    Private Sub tsPeriodLength8_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength8.TimeChanged
         PageOptionStore.Time("PeriodLength8") = NewTime
     End Sub
 
-    Private Sub tsPeriodLength9_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength9.TimeChanged
+    Private Sub tsPeriodLength9_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsPeriodLength9.TimeChanged
         PageOptionStore.Time("PeriodLength9") = NewTime
     End Sub
 
@@ -285,7 +285,7 @@ Friend Class frmOptions
     ''' Blood, injury and recovery durations are stored as Time entries, separate from the Text
     ''' labels that share their names.
     ''' </summary>
-    Private Sub tsBloodTime_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsBloodTime.TimeChanged
+    Private Sub tsBloodTime_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsBloodTime.TimeChanged
         PageOptionStore.Time("BloodTime") = NewTime
     End Sub
 
@@ -299,7 +299,7 @@ Friend Class frmOptions
 
     End Sub
 
-    Private Sub tsInjuryTime_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsInjuryTime.TimeChanged
+    Private Sub tsInjuryTime_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsInjuryTime.TimeChanged
         PageOptionStore.Time("InjuryTime") = NewTime
     End Sub
 
@@ -308,7 +308,7 @@ Friend Class frmOptions
 
 #Region "Recover Time"
 
-    Private Sub tsRecoveryTime_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsRecoveryTime.TimeChanged
+    Private Sub tsRecoveryTime_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsRecoveryTime.TimeChanged
         PageOptionStore.Time("RecoveryTime") = NewTime
     End Sub
 
@@ -322,7 +322,7 @@ Friend Class frmOptions
         If Me.chkShowControlScreen.CheckState = CheckState.Checked Then
             ' If the feature is disabled, the box is unchecked again before storing, so a refused
             ' tick is never saved.
-            If MyReg.FeatureEnable(1008, "Control Screen") = GALRARIX.Registration.RegMain.FeatureStateReturn.Disable Then
+            If MyReg.FeatureEnable(1008, "Control Screen") = MD.Registration.RegMain.FeatureStateReturn.Disable Then
                 Me.chkShowControlScreen.CheckState = CheckState.Unchecked
             End If
         End If
@@ -330,7 +330,7 @@ Friend Class frmOptions
         PageOptionStore.Text("ShowControlScreen") = CStr(chkShowControlScreen.CheckState)
     End Sub
 
-    Private Sub cdsPeriodDirection_ClockDirectionChanged(ByRef sender As GALRARIX.Options.ClockDirectionSelect, ByVal NewSetting As GALRARIX.Timing.TimeKeeper.CountDirectionEnum) Handles cdsPeriodDirection.ClockDirectionChanged
+    Private Sub cdsPeriodDirection_ClockDirectionChanged(ByRef sender As MD.Options.ClockDirectionSelect, ByVal NewSetting As MD.Timing.TimeKeeper.CountDirectionEnum) Handles cdsPeriodDirection.ClockDirectionChanged
         PageOptionStore.ClockDirection("PeriodDirection") = NewSetting
     End Sub
 
@@ -359,15 +359,15 @@ Friend Class frmOptions
         PageOptionStore.Text("SaveWindowState") = CStr(chkSaveWindowState.CheckState)
     End Sub
 
-    Private Sub ssEndOfTimeout_DefaultClicked(ByRef sender As GALRARIX.Options.SoundSelect) Handles ssEndOfTimeout.DefaultClicked
+    Private Sub ssEndOfTimeout_DefaultClicked(ByRef sender As MD.Options.SoundSelect) Handles ssEndOfTimeout.DefaultClicked
         ssEndOfTimeout.Sound = PageOptionStore.SoundDefault("EndOfTimeOut")
     End Sub
 
-    Private Sub ssEndOfTimeout_SoundChanged(ByRef sender As GALRARIX.Options.SoundSelect, ByVal NewSound As String) Handles ssEndOfTimeout.SoundChanged
+    Private Sub ssEndOfTimeout_SoundChanged(ByRef sender As MD.Options.SoundSelect, ByVal NewSound As String) Handles ssEndOfTimeout.SoundChanged
         PageOptionStore.Sound("EndOfTimeOut") = NewSound
     End Sub
 
-    Private Sub tsTimeOutLength_TimeChanged(ByRef sender As GALRARIX.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsTimeOutLength.TimeChanged
+    Private Sub tsTimeOutLength_TimeChanged(ByRef sender As MD.Options.TimeSelect, ByVal NewTime As System.TimeSpan) Handles tsTimeOutLength.TimeChanged
         PageOptionStore.Time("TimeOutLength") = NewTime
     End Sub
 
