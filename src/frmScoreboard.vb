@@ -8,9 +8,6 @@ Friend Class frmScoreboard
             Return m_InjuryShown
         End Get
         Set(ByVal value As Boolean)
-            Dim InjuryShown As Boolean = True
-
-
             m_InjuryShown = value
             ' Only one panel's clocks run at a time: hiding the injury panel stops all six blood,
             ' injury and recovery clocks, and showing it stops the period clock and the advantage
@@ -33,9 +30,7 @@ Friend Class frmScoreboard
                         .hRecoveryV.Running = False
                     End With
 
-                ' InjuryShown here is the local set to True just above, not the property, so this
-                ' branch runs whenever value is True.
-                Case InjuryShown
+                Case True
                     ScoreboardControl.Visible = False
                     InjuryControl.Visible = True
                     frmController.ScoreboardController.Visible = False
@@ -176,8 +171,8 @@ Friend Class frmScoreboard
         SBOptions.TimeAdd("InjuryTime", New TimeSpan(0, 1, 30))      'Time given for nonblood injury time
         SBOptions.TimeAdd("RecoveryTime", New TimeSpan(0, 2, 0))     'Time given for recovery after nonblood injury
         SBOptions.ClockDirectionAdd("PeriodDirection", MD.Timing.TimeKeeper.CountDirectionEnum.Down)
-        SBOptions.TextAdd("ShowControlScreen", CInt(1))
-        SBOptions.TextAdd("ShowHelpAfterSplash", CInt(1))
+        SBOptions.TextAdd("ShowControlScreen", 1)
+        SBOptions.TextAdd("ShowHelpAfterSplash", 1)
         SBOptions.TimeAdd("PeriodLength1", New TimeSpan(0, 2, 0)) 'Time given for first period
         SBOptions.TimeAdd("PeriodLength2", New TimeSpan(0, 2, 0)) 'Time given for second period
         SBOptions.TimeAdd("PeriodLength3", New TimeSpan(0, 2, 0)) 'Time given for third period

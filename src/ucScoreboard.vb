@@ -186,7 +186,7 @@ Friend Class ucScoreboard
                 ' starts from zero.
                 hPeriodTime.Time = GetCurrentPeriodLength()
             Case Else
-                hPeriodTime.Time = New TimeSpan(0, 0, 0, 0, 0)
+                hPeriodTime.Time = TimeSpan.Zero
         End Select
     End Sub
 
@@ -257,11 +257,11 @@ Friend Class ucScoreboard
     End Function
 
     Friend Sub ScorePlayerHomePlus1()
-        hPlayerScoreH.Value = CDbl(hPlayerScoreH.Value) + 1
+        hPlayerScoreH.Value = hPlayerScoreH.Value + 1
     End Sub
 
     Friend Sub ScorePlayerVisitorPlus1()
-        hPlayerScoreV.Value = CDbl(hPlayerScoreV.Value) + 1
+        hPlayerScoreV.Value = hPlayerScoreV.Value + 1
     End Sub
 
     Friend Sub ResetMatch()
@@ -276,9 +276,9 @@ Friend Class ucScoreboard
         End If
 
         ' Team scores, match number and weight are kept across a match reset.
-        hPlayerScoreH.Value = CStr(0)
-        hPlayerScoreV.Value = CStr(0)
-        hPeriod.Value = CStr(1)
+        hPlayerScoreH.Value = "0"
+        hPlayerScoreV.Value = "0"
+        hPeriod.Value = "1"
         PeriodClockReset()
         ' The riding clock is zeroed before TimeAdvantage(None) so UpdateTimeAdvantage draws it
         ' with the neutral colour and a zero value.
@@ -290,13 +290,13 @@ Friend Class ucScoreboard
     End Sub
 
     Friend Sub PeriodPlus1()
-        hPeriod.Value = CStr(CDbl(hPeriod.Value) + 1)
+        hPeriod.Value = hPeriod.Value + 1
         ' Loads the new period's length, or zero when counting up.
         PeriodClockReset()
     End Sub
 
     Friend Sub PeriodMinus1()
-        hPeriod.Value = CStr(CDbl(hPeriod.Value) - 1)
+        hPeriod.Value = hPeriod.Value - 1
         PeriodClockReset()
     End Sub
 
