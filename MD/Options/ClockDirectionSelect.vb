@@ -73,8 +73,7 @@ Namespace Options
 
         Private Sub cboDirection_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboDirection.SelectedIndexChanged
             If m_Setting Then Exit Sub
-            Dim self As ClockDirectionSelect = Me
-            RaiseEvent ClockDirectionChanged(self, ClockDirectionSetting)
+            RaiseEvent ClockDirectionChanged(Me, ClockDirectionSetting)
         End Sub
 
     End Class

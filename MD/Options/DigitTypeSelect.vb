@@ -109,8 +109,7 @@ Namespace Options
             Dim frame As Control = CType(sender, Control)
             If TypeOf sender Is LED.LEDNumber Then frame = frame.Parent
             DigitTypeSetting = CType(frame.Tag, LED.LEDTypeEnum)
-            Dim self As DigitTypeSelect = Me
-            RaiseEvent DigitTypeChanged(self, m_DigitTypeSetting)
+            RaiseEvent DigitTypeChanged(Me, m_DigitTypeSetting)
         End Sub
 
     End Class

@@ -55,8 +55,7 @@ Namespace Options
                 m_Sound = value
                 ' The name after the last folder separator, whichever way the path is written.
                 lblFileName.Text = If(value, "").Substring(If(value, "").LastIndexOfAny(New Char() {"\"c, "/"c}) + 1)
-                Dim self As SoundSelect = Me
-                RaiseEvent SoundChanged(self, value)
+                RaiseEvent SoundChanged(Me, value)
             End Set
         End Property
 
@@ -120,8 +119,7 @@ Namespace Options
         End Sub
 
         Private Sub btnDefault_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDefault.Click
-            Dim self As SoundSelect = Me
-            RaiseEvent DefaultClicked(self)
+            RaiseEvent DefaultClicked(Me)
         End Sub
 
     End Class

@@ -197,8 +197,7 @@ Namespace Options
 
         Private Sub Boxes_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles udHours.ValueChanged, udMinutes.ValueChanged, udSeconds.ValueChanged
             If m_Setting Then Exit Sub
-            Dim self As TimeSelect = Me
-            RaiseEvent TimeChanged(self, Time)
+            RaiseEvent TimeChanged(Me, Time)
         End Sub
 
     End Class
