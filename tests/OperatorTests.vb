@@ -1,10 +1,10 @@
 Imports Wrestling_Scoreboard_Pro
 
 ''' <summary>
-''' The operator's jobs, each through the program's own forms as frmScoreboard's default instance
-''' joins them, from the defaults.
+''' What the operator does, each through the program's own forms as frmScoreboard's default
+''' instance joins them, from the defaults.
 ''' </summary>
-Public Class JobsTests
+Public Class OperatorTests
 
     ''' <summary>
     ''' The control screen, shown: the licence keeps it hidden, so the test shows it, behind the
