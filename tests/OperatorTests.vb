@@ -179,7 +179,7 @@ Public Class OperatorTests
                          ' The visitor riding takes the home advantage down, through zero.
                          Controller.ScoreboardController.tsTimeAdvantage.Time = TimeSpan.FromSeconds(0.2)
                          Controller.ScoreboardController.btnTimeAdvantageSetH.PerformClick()
-                         UiThread.CallProtected(Panel.ShapeContainer1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, Panel.shpTimeAdvantageVisitor.Location.X + 5, Panel.shpTimeAdvantageVisitor.Location.Y + 5, 0))
+                         UiThread.CallProtected(Panel.ShapeContainer1, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, Panel.shpTimeAdvantageVisitor.Location.X + Panel.shpTimeAdvantageVisitor.Size.Width \ 2, Panel.shpTimeAdvantageVisitor.Location.Y + Panel.shpTimeAdvantageVisitor.Size.Height \ 2, 0))
                          Assert.Equal(SBOptions.Color("ScoresVisitor"), Panel.shpTimeAdvantageVisitor.FillColor)
                          UiThread.Press(Panel, Keys.S)
                          UiThread.Pump(600)
